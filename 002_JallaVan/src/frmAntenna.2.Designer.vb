@@ -1,0 +1,4 @@
+Partial Class frmAntenna
+    Inherits System.Windows.Forms.Form
+
+End Class

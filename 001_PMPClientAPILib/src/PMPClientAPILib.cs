@@ -376,30 +376,24 @@ namespace PMPClientAPILib {
     }
 
     /// <summary>
-    /// TypeLibType 16 marks these delegates as hidden; ComVisible false keeps them out of exported
-    /// type information, since they exist only for managed event wiring.
+    /// ComVisible false keeps these delegates out of exported type information, since they exist
+    /// only for managed event wiring.
     /// </summary>
-    [TypeLibType(((short)(16)))]
     [ComVisible(false)]
     public delegate void _IClientEvents_OnCloseEventHandler([In(), MarshalAs(UnmanagedType.Interface)] PMPClientAPILib.client client, [In(), MarshalAs(UnmanagedType.Interface)] PMPClientAPILib.ErrorCode errCode);
 
-    [TypeLibType(((short)(16)))]
     [ComVisible(false)]
     public delegate void _IClientEvents_OnMessageEventHandler([In(), MarshalAs(UnmanagedType.Interface)] PMPClientAPILib.client client, [In(), MarshalAs(UnmanagedType.Interface)] PMPClientAPILib.ClientMessage msg);
 
-    [TypeLibType(((short)(16)))]
     [ComVisible(false)]
     public delegate void _IClientEvents_OnUserEventEventHandler([In()] int eventID, [In()] int iParam32, [In()] long iParam64);
 
-    [TypeLibType(((short)(16)))]
     [ComVisible(false)]
     public delegate void _IClientEvents_OnOpenEventHandler([In(), MarshalAs(UnmanagedType.Interface)] PMPClientAPILib.client client, [In(), MarshalAs(UnmanagedType.BStr)] string Address);
 
-    [TypeLibType(((short)(16)))]
     [ComVisible(false)]
     public delegate void _IClientEvents_OnOpenningEventHandler([In(), MarshalAs(UnmanagedType.Interface)] PMPClientAPILib.client client, [In(), MarshalAs(UnmanagedType.BStr)] string Address);
 
-    [TypeLibType(((short)(16)))]
     [ComVisible(false)]
     public delegate void _IClientEvents_OnDBSResponseEventHandler([In(), MarshalAs(UnmanagedType.Interface)] PMPClientAPILib.client client, [In(), MarshalAs(UnmanagedType.Interface)] PMPClientAPILib.DBSCommand cmd);
 }

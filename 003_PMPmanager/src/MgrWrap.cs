@@ -40,6 +40,18 @@ namespace PMPmanager
         public delegate void OnClosedHandler(string connID, Int32 state);
         public event OnClosedHandler OnClosed;
 
+        /// <summary>
+        /// Creates the client with the login it keeps and joins its events; it does not connect.
+        /// </summary>
+        public PMPmgr(string user, string password)
+        {
+            this.lockObj = new object();
+            this.pmpClient = new clientClass(user, password);
+            this.pmpClient.OnMessage += new _IClientEvents_OnMessageEventHandler(OnMessageRecieved);
+            this.pmpClient.OnClose += new _IClientEvents_OnCloseEventHandler(OnCloseRecieved);
+            this.rcwHandle = GCHandle.Alloc(this.pmpClient);
+        }
+
         #region Invoking methods
         /// <summary>
         /// The client is terminated only while rcwHandle is allocated, and the handle is freed

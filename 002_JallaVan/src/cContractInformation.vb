@@ -139,7 +139,7 @@ Partial Public Class cContractInformation
                 ' are allowed.
                 If (Not (Not (RollOrder = "T") And Not (RollOrder_text = "T") And InStr(arr(3 * i), "/", CompareMethod.Text) > 1)) Then
 
-                    c = New cContractInformation
+                    c = New cContractInformation(arr(3 * i))
                     With c
                         .contractName = arr(3 * i)
                         ' The text is converted to Double here. Non-numeric text throws and ends

@@ -14,6 +14,11 @@ Imports SHDocVw
 Partial Public Class frmAntenna
     Inherits System.Windows.Forms.Form
 
+    ' The alert window found last, its process id and its process; hwin is shared with the popup thread.
+    Public hwin As Integer
+    Private pid As Integer
+    Private p_temp As Process
+
 #Region "tmrTrade_Elapsed -- Host by the public .Net object on a queue.Timer thread"
 
     ''' <summary>

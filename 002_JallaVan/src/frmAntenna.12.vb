@@ -96,7 +96,7 @@ DelOrderError:
             If StrComp(aTradingStatus.symbol, inSym) = 0 Then
                 For Each aOrder In cOrder.outstandingCollection
                     If StrComp(aOrder.contractCode, aTradingStatus.symbol) = 0 And StrComp(aOrder.inputBy, AutoTradeID) = 0 And StrComp(aOrder.accountNo, TradingAcct) = 0 And (aOrder.orderQuantity - aOrder.partialQuantity) > 0 Then
-                        webConn.ReduceOrder(aOrder.orderNo, CInt(aOrder.orderQuantity() - aOrder.partialQuantity), AutoTradeID)
+                        webConn.ReduceOrder(aOrder.orderNo, CInt(aOrder.orderQuantity - aOrder.partialQuantity), AutoTradeID)
                     End If
                 Next
                 For Each aOrder In cOrder.pendingCollection

@@ -59,11 +59,7 @@ tryAgain:
 
     End Sub
 
-    Private Delegate Sub _delInit()
-
     Private Delegate Sub _delUpdateDisplay(ByVal conID As String, ByVal Key As String, ByVal Fid As String, ByVal Value As String)
-
-    Private Delegate Sub _delUpdateNotification()
 
     Private Delegate Sub displayStatusODelegate(ByVal b As Button, ByVal status As Integer)
     Private Delegate Sub displayStatusPDelegate(ByVal b As Button, ByVal status As Integer)

@@ -73,7 +73,7 @@ Partial Public Class frmAntenna
                             cOrder.removeOrderFromCollections(futuresType, CStr(orderNo), 3)
                         End If
                     Else
-                        oldOrder = cOrder.getOrderFromCollections(futuresType, orderNo, 1)
+                        oldOrder = cOrder.getOrderFromCollections(futuresType, CStr(orderNo), 1)
                         oldOrder.status = oNewOrder.status
                     End If
 
@@ -102,7 +102,7 @@ Partial Public Class frmAntenna
                     ' unknown one is taken out of collection 3 and the parsed message itself is
                     ' stored in collection 1.
                     If cOrder.isOrderExist(futuresType, 1, orderNo) = True Then
-                        oldOrder = cOrder.getOrderFromCollections(futuresType, orderNo, 1)
+                        oldOrder = cOrder.getOrderFromCollections(futuresType, CStr(orderNo), 1)
                         oldOrder.status = oNewOrder.status
                     Else
                         If cOrder.isOrderExist(futuresType, 3, orderNo) = True Then
@@ -126,7 +126,7 @@ Partial Public Class frmAntenna
                     ' to collection 2 already reads OSOG. If the order is already in collection 2,
                     ' only its price is refreshed.
                     If cOrder.isOrderExist(futuresType, 1, orderNo) = True Then
-                        oldOrder = cOrder.getOrderFromCollections(futuresType, orderNo, 1)
+                        oldOrder = cOrder.getOrderFromCollections(futuresType, CStr(orderNo), 1)
                         oldOrder.status = oNewOrder.status
                         cOrder.removeOrderFromCollections(futuresType, CStr(orderNo), 1)
                         If cOrder.isOrderExist(futuresType, 2, orderNo) = False Then
@@ -135,7 +135,7 @@ Partial Public Class frmAntenna
                     ElseIf cOrder.isOrderExist(futuresType, 2, orderNo) = False Then
                         cOrder.addOrderToCollections(oNewOrder.futuresType, oNewOrder, CStr(orderNo), 2)
                     Else
-                        oldOrderO = cOrder.getOrderFromCollections(futuresType, orderNo, 2)
+                        oldOrderO = cOrder.getOrderFromCollections(futuresType, CStr(orderNo), 2)
                         oldOrderO.price = oNewOrder.price
                     End If
 
@@ -153,7 +153,7 @@ Partial Public Class frmAntenna
                         If cOrder.isOrderExist(futuresType, 3, orderNo) = True Then cOrder.removeOrderFromCollections(futuresType, CStr(orderNo), 3)
 
                         If cOrder.isOrderExist(futuresType, 1, orderNo) = True Then
-                            oldOrderJ = cOrder.getOrderFromCollections(futuresType, orderNo, 1)
+                            oldOrderJ = cOrder.getOrderFromCollections(futuresType, CStr(orderNo), 1)
                             oldOrderJ.status = oNewOrder.status
                             oldOrderJ.executedTime = oNewOrder.executedTime
                             ' The stored object, now carrying the rejection status and executed
@@ -194,7 +194,7 @@ Partial Public Class frmAntenna
                         ' and the order leaves collection 2; a withdrawal of 3 gives 9 and it
                         ' stays.
                         If cOrder.isOrderExist(futuresType, 2, oNewOrder.referenceNo) = True Then
-                            oldOrderW = cOrder.getOrderFromCollections(futuresType, oNewOrder.referenceNo, 2)
+                            oldOrderW = cOrder.getOrderFromCollections(futuresType, CStr(oNewOrder.referenceNo), 2)
                             With oldOrderW
                                 .partialQuantity = .partialQuantity + oNewOrder.partialQuantity
                                 If .orderQuantity <= .partialQuantity Then
@@ -213,7 +213,7 @@ Partial Public Class frmAntenna
                             cOrder.addOrderToCollections(oNewOrder.futuresType, oNewOrder, orderNo, 4)
                         Else
                             If cOrder.isOrderExist(futuresType, 1, oNewOrder.referenceNo) = True Then
-                                oldOrderW = cOrder.getOrderFromCollections(futuresType, oNewOrder.referenceNo, 1)
+                                oldOrderW = cOrder.getOrderFromCollections(futuresType, CStr(oNewOrder.referenceNo), 1)
                                 With oldOrderW
                                     .partialQuantity = .partialQuantity + oNewOrder.partialQuantity
                                     If .orderQuantity <= .partialQuantity Then
@@ -255,7 +255,7 @@ Partial Public Class frmAntenna
 
                             IsOrderComplete = False
                             If cOrder.isOrderExist(futuresType, 2, oNewOrder.referenceNo) = True Then
-                                oldOrderD = cOrder.getOrderFromCollections(futuresType, oNewOrder.referenceNo, 2)
+                                oldOrderD = cOrder.getOrderFromCollections(futuresType, CStr(oNewOrder.referenceNo), 2)
                                 With oldOrderD
                                     .partialQuantity = .partialQuantity + oNewOrder.partialQuantity
                                     If .orderQuantity <= .partialQuantity Then
@@ -277,7 +277,7 @@ Partial Public Class frmAntenna
                                 ' into collection 2 under the reference number with its status
                                 ' forced to OSOG.
                                 If cOrder.isOrderExist(futuresType, 1, oNewOrder.referenceNo) = True Then
-                                    oldOrderD = cOrder.getOrderFromCollections(futuresType, oNewOrder.referenceNo, 1)
+                                    oldOrderD = cOrder.getOrderFromCollections(futuresType, CStr(oNewOrder.referenceNo), 1)
                                     With oldOrderD
                                         .partialQuantity = .partialQuantity + oNewOrder.partialQuantity
                                         If .orderQuantity <= .partialQuantity Then

@@ -447,12 +447,12 @@ Partial Public Class frmAntenna
                         ' 17:15 and T1End 03:00, both 23:30 and 01:00 pass. With Is24HrPrice set,
                         ' any time at or after FutHDBE or at or before 08:00:00 also passes. And
                         ' and AndAlso bind tighter than Or, so each continued line is one window.
-                        If DateDiff(DateInterval.Second, AMStart, Format(mRcd.ldate, "HH:mm:ss")) >= 0 And DateDiff(DateInterval.Second, Format(mRcd.ldate, "HH:mm:ss"), AMEnd) >= 0 Or _
-                        DateDiff(DateInterval.Second, PMStart, Format(mRcd.ldate, "HH:mm:ss")) >= 0 And DateDiff(DateInterval.Second, Format(mRcd.ldate, "HH:mm:ss"), PMEnd) >= 0 Or _
-                        CDate(T1End).TimeOfDay > TimeSpan.FromHours(6) AndAlso DateDiff(DateInterval.Second, T1Start, Format(mRcd.ldate, "HH:mm:ss")) >= 0 And DateDiff(DateInterval.Second, Format(mRcd.ldate, "HH:mm:ss"), T1End) >= 0 Or _
-                        CDate(T1End).TimeOfDay <= TimeSpan.FromHours(6) AndAlso DateDiff(DateInterval.Second, T1Start, Format(mRcd.ldate, "HH:mm:ss")) >= 0 And DateDiff(DateInterval.Second, Format(mRcd.ldate, "HH:mm:ss"), TimeSpan.FromDays(1).Subtract(TimeSpan.FromSeconds(1)).ToString()) >= 0 Or _
-                        CDate(T1End).TimeOfDay <= TimeSpan.FromHours(6) AndAlso DateDiff(DateInterval.Second, TimeSpan.FromHours(0).ToString(), Format(mRcd.ldate, "HH:mm:ss")) >= 0 And DateDiff(DateInterval.Second, Format(mRcd.ldate, "HH:mm:ss"), T1End) >= 0 Or _
-                        Is24HrPrice And (DateDiff(DateInterval.Second, Format(mRcd.ldate, "HH:mm:ss"), FutHDBE) <= 0 Or DateDiff(DateInterval.Second, "08:00:00", Format(mRcd.ldate, "HH:mm:ss")) <= 0) Then
+                        If DateDiff(DateInterval.Second, CDate(AMStart), CDate(Format(mRcd.ldate, "HH:mm:ss"))) >= 0 And DateDiff(DateInterval.Second, CDate(Format(mRcd.ldate, "HH:mm:ss")), CDate(AMEnd)) >= 0 Or _
+                        DateDiff(DateInterval.Second, CDate(PMStart), CDate(Format(mRcd.ldate, "HH:mm:ss"))) >= 0 And DateDiff(DateInterval.Second, CDate(Format(mRcd.ldate, "HH:mm:ss")), CDate(PMEnd)) >= 0 Or _
+                        CDate(T1End).TimeOfDay > TimeSpan.FromHours(6) AndAlso DateDiff(DateInterval.Second, CDate(T1Start), CDate(Format(mRcd.ldate, "HH:mm:ss"))) >= 0 And DateDiff(DateInterval.Second, CDate(Format(mRcd.ldate, "HH:mm:ss")), CDate(T1End)) >= 0 Or _
+                        CDate(T1End).TimeOfDay <= TimeSpan.FromHours(6) AndAlso DateDiff(DateInterval.Second, CDate(T1Start), CDate(Format(mRcd.ldate, "HH:mm:ss"))) >= 0 And DateDiff(DateInterval.Second, CDate(Format(mRcd.ldate, "HH:mm:ss")), CDate(TimeSpan.FromDays(1).Subtract(TimeSpan.FromSeconds(1)).ToString())) >= 0 Or _
+                        CDate(T1End).TimeOfDay <= TimeSpan.FromHours(6) AndAlso DateDiff(DateInterval.Second, CDate(TimeSpan.FromHours(0).ToString()), CDate(Format(mRcd.ldate, "HH:mm:ss"))) >= 0 And DateDiff(DateInterval.Second, CDate(Format(mRcd.ldate, "HH:mm:ss")), CDate(T1End)) >= 0 Or _
+                        Is24HrPrice And (DateDiff(DateInterval.Second, CDate(Format(mRcd.ldate, "HH:mm:ss")), CDate(FutHDBE)) <= 0 Or DateDiff(DateInterval.Second, CDate("08:00:00"), CDate(Format(mRcd.ldate, "HH:mm:ss"))) <= 0) Then
 
                             ' A price or quantity of -1 is treated as unset. The flag is cleared
                             ' without sending, so that trade is dropped rather than retried.
@@ -468,30 +468,30 @@ Partial Public Class frmAntenna
                                 ' T1StartRndDn) is restamped to the rounded time and buffered. A
                                 ' trade in an end-edge window is restamped to the rounded-up time
                                 ' and sent at once. Any other trade keeps its own time.
-                                If DateDiff(DateInterval.Second, AMStart, Format(mRcd.ldate, "HH:mm:ss")) >= 0 And DateDiff(DateInterval.Second, Format(mRcd.ldate, "HH:mm:ss"), AMStartRndDn) >= 0 Then
+                                If DateDiff(DateInterval.Second, CDate(AMStart), CDate(Format(mRcd.ldate, "HH:mm:ss"))) >= 0 And DateDiff(DateInterval.Second, CDate(Format(mRcd.ldate, "HH:mm:ss")), CDate(AMStartRndDn)) >= 0 Then
 
                                     dtArrayDate = mRcd.ldate.Date.Add(CDate(AMStartRndDn).TimeOfDay)
 
                                     SendArrayFirst = False
-                                ElseIf DateDiff(DateInterval.Second, AMEndRndUp, Format(mRcd.ldate, "HH:mm:ss")) >= 0 And DateDiff(DateInterval.Second, Format(mRcd.ldate, "HH:mm:ss"), AMEnd) >= 0 Then
+                                ElseIf DateDiff(DateInterval.Second, CDate(AMEndRndUp), CDate(Format(mRcd.ldate, "HH:mm:ss"))) >= 0 And DateDiff(DateInterval.Second, CDate(Format(mRcd.ldate, "HH:mm:ss")), CDate(AMEnd)) >= 0 Then
 
                                     dtArrayDate = mRcd.ldate.Date.Add(CDate(AMEndRndUp).TimeOfDay)
 
-                                ElseIf DateDiff(DateInterval.Second, PMStart, Format(mRcd.ldate, "HH:mm:ss")) >= 0 And DateDiff(DateInterval.Second, Format(mRcd.ldate, "HH:mm:ss"), PMStartRndDn) >= 0 Then
+                                ElseIf DateDiff(DateInterval.Second, CDate(PMStart), CDate(Format(mRcd.ldate, "HH:mm:ss"))) >= 0 And DateDiff(DateInterval.Second, CDate(Format(mRcd.ldate, "HH:mm:ss")), CDate(PMStartRndDn)) >= 0 Then
 
                                     dtArrayDate = mRcd.ldate.Date.Add(CDate(PMStartRndDn).TimeOfDay)
 
                                     SendArrayFirst = False
-                                ElseIf DateDiff(DateInterval.Second, PMEndRndUp, Format(mRcd.ldate, "HH:mm:ss")) >= 0 And DateDiff(DateInterval.Second, Format(mRcd.ldate, "HH:mm:ss"), PMEnd) >= 0 Then
+                                ElseIf DateDiff(DateInterval.Second, CDate(PMEndRndUp), CDate(Format(mRcd.ldate, "HH:mm:ss"))) >= 0 And DateDiff(DateInterval.Second, CDate(Format(mRcd.ldate, "HH:mm:ss")), CDate(PMEnd)) >= 0 Then
 
                                     dtArrayDate = mRcd.ldate.Date.Add(CDate(PMEndRndUp).TimeOfDay)
 
-                                ElseIf DateDiff(DateInterval.Second, T1Start, Format(mRcd.ldate, "HH:mm:ss")) >= 0 And DateDiff(DateInterval.Second, Format(mRcd.ldate, "HH:mm:ss"), T1StartRndDn) >= 0 Then
+                                ElseIf DateDiff(DateInterval.Second, CDate(T1Start), CDate(Format(mRcd.ldate, "HH:mm:ss"))) >= 0 And DateDiff(DateInterval.Second, CDate(Format(mRcd.ldate, "HH:mm:ss")), CDate(T1StartRndDn)) >= 0 Then
 
                                     dtArrayDate = mRcd.ldate.Date.Add(CDate(T1StartRndDn).TimeOfDay)
 
                                     SendArrayFirst = False
-                                ElseIf DateDiff(DateInterval.Second, T1EndRndUp, Format(mRcd.ldate, "HH:mm:ss")) >= 0 And DateDiff(DateInterval.Second, Format(mRcd.ldate, "HH:mm:ss"), T1End) >= 0 Then
+                                ElseIf DateDiff(DateInterval.Second, CDate(T1EndRndUp), CDate(Format(mRcd.ldate, "HH:mm:ss"))) >= 0 And DateDiff(DateInterval.Second, CDate(Format(mRcd.ldate, "HH:mm:ss")), CDate(T1End)) >= 0 Then
 
                                     dtArrayDate = mRcd.ldate.Date.Add(CDate(T1EndRndUp).TimeOfDay)
 
@@ -617,9 +617,9 @@ Partial Public Class frmAntenna
                         ' buffering and the one-minute shift.
                         If mRcd.symbol.EndsWith("_INDEX") Then
 
-                            If DateDiff(DateInterval.Second, FutHDBS, Format(mRcd.ldate, "HH:mm:ss")) >= 0 And DateDiff(DateInterval.Second, Format(mRcd.ldate, "HH:mm:ss"), FutHDBE) >= 0 Or _
-                               DateDiff(DateInterval.Second, Format(mRcd.ldate, "HH:mm:ss"), FutHDAE) >= 0 And DateDiff(DateInterval.Second, FutHDAS, Format(mRcd.ldate, "HH:mm:ss")) >= 0 Or _
-                               Is24HrPrice And (DateDiff(DateInterval.Second, Format(mRcd.ldate, "HH:mm:ss"), FutHDBE) <= 0 Or DateDiff(DateInterval.Second, "08:00:00", Format(mRcd.ldate, "HH:mm:ss")) <= 0) Then
+                            If DateDiff(DateInterval.Second, CDate(FutHDBS), CDate(Format(mRcd.ldate, "HH:mm:ss"))) >= 0 And DateDiff(DateInterval.Second, CDate(Format(mRcd.ldate, "HH:mm:ss")), CDate(FutHDBE)) >= 0 Or _
+                               DateDiff(DateInterval.Second, CDate(Format(mRcd.ldate, "HH:mm:ss")), CDate(FutHDAE)) >= 0 And DateDiff(DateInterval.Second, CDate(FutHDAS), CDate(Format(mRcd.ldate, "HH:mm:ss"))) >= 0 Or _
+                               Is24HrPrice And (DateDiff(DateInterval.Second, CDate(Format(mRcd.ldate, "HH:mm:ss")), CDate(FutHDBE)) <= 0 Or DateDiff(DateInterval.Second, CDate("08:00:00"), CDate(Format(mRcd.ldate, "HH:mm:ss"))) <= 0) Then
 
                                 If mRcd.lprice <> -1 Then
                                     lRet = SendTrade(Key, mRcd.lprice, 0, 0, 0, 0, 0, 1000, 0, 0, mRcd.ldate.Year, _
@@ -639,12 +639,12 @@ Partial Public Class frmAntenna
                             End If
 
                         Else
-                            If DateDiff(DateInterval.Second, AMStart, Format(mRcd.ldate, "HH:mm:ss")) >= 0 And DateDiff(DateInterval.Second, Format(mRcd.ldate, "HH:mm:ss"), AMEnd) >= 0 Or _
-                            DateDiff(DateInterval.Second, PMStart, Format(mRcd.ldate, "HH:mm:ss")) >= 0 And DateDiff(DateInterval.Second, Format(mRcd.ldate, "HH:mm:ss"), PMEnd) >= 0 Or _
-                            CDate(T1End).TimeOfDay > TimeSpan.FromHours(6) AndAlso DateDiff(DateInterval.Second, T1Start, Format(mRcd.ldate, "HH:mm:ss")) >= 0 And DateDiff(DateInterval.Second, Format(mRcd.ldate, "HH:mm:ss"), T1End) >= 0 Or _
-                            CDate(T1End).TimeOfDay <= TimeSpan.FromHours(6) AndAlso DateDiff(DateInterval.Second, T1Start, Format(mRcd.ldate, "HH:mm:ss")) >= 0 And DateDiff(DateInterval.Second, Format(mRcd.ldate, "HH:mm:ss"), TimeSpan.FromDays(1).Subtract(TimeSpan.FromSeconds(1)).ToString()) >= 0 Or _
-                            CDate(T1End).TimeOfDay <= TimeSpan.FromHours(6) AndAlso DateDiff(DateInterval.Second, TimeSpan.FromHours(0).ToString(), Format(mRcd.ldate, "HH:mm:ss")) >= 0 And DateDiff(DateInterval.Second, Format(mRcd.ldate, "HH:mm:ss"), T1End) >= 0 Or _
-                            Is24HrPrice And (DateDiff(DateInterval.Second, Format(mRcd.ldate, "HH:mm:ss"), FutHDBE) <= 0 Or DateDiff(DateInterval.Second, "08:00:00", Format(mRcd.ldate, "HH:mm:ss")) <= 0) Then
+                            If DateDiff(DateInterval.Second, CDate(AMStart), CDate(Format(mRcd.ldate, "HH:mm:ss"))) >= 0 And DateDiff(DateInterval.Second, CDate(Format(mRcd.ldate, "HH:mm:ss")), CDate(AMEnd)) >= 0 Or _
+                            DateDiff(DateInterval.Second, CDate(PMStart), CDate(Format(mRcd.ldate, "HH:mm:ss"))) >= 0 And DateDiff(DateInterval.Second, CDate(Format(mRcd.ldate, "HH:mm:ss")), CDate(PMEnd)) >= 0 Or _
+                            CDate(T1End).TimeOfDay > TimeSpan.FromHours(6) AndAlso DateDiff(DateInterval.Second, CDate(T1Start), CDate(Format(mRcd.ldate, "HH:mm:ss"))) >= 0 And DateDiff(DateInterval.Second, CDate(Format(mRcd.ldate, "HH:mm:ss")), CDate(T1End)) >= 0 Or _
+                            CDate(T1End).TimeOfDay <= TimeSpan.FromHours(6) AndAlso DateDiff(DateInterval.Second, CDate(T1Start), CDate(Format(mRcd.ldate, "HH:mm:ss"))) >= 0 And DateDiff(DateInterval.Second, CDate(Format(mRcd.ldate, "HH:mm:ss")), CDate(TimeSpan.FromDays(1).Subtract(TimeSpan.FromSeconds(1)).ToString())) >= 0 Or _
+                            CDate(T1End).TimeOfDay <= TimeSpan.FromHours(6) AndAlso DateDiff(DateInterval.Second, CDate(TimeSpan.FromHours(0).ToString()), CDate(Format(mRcd.ldate, "HH:mm:ss"))) >= 0 And DateDiff(DateInterval.Second, CDate(Format(mRcd.ldate, "HH:mm:ss")), CDate(T1End)) >= 0 Or _
+                            Is24HrPrice And (DateDiff(DateInterval.Second, CDate(Format(mRcd.ldate, "HH:mm:ss")), CDate(FutHDBE)) <= 0 Or DateDiff(DateInterval.Second, CDate("08:00:00"), CDate(Format(mRcd.ldate, "HH:mm:ss"))) <= 0) Then
 
                                 ' Unlike the stock path, a zero volume is dropped here too: the
                                 ' flag is cleared without a send.
@@ -658,30 +658,30 @@ Partial Public Class frmAntenna
                                     ' sent and stays ready.
                                     If dtArrayDate <> initDate Then
                                         Dim SendArrayFirst As Boolean = True
-                                        If DateDiff(DateInterval.Second, AMStart, Format(mRcd.ldate, "HH:mm:ss")) >= 0 And DateDiff(DateInterval.Second, Format(mRcd.ldate, "HH:mm:ss"), AMStartRndDn) >= 0 Then
+                                        If DateDiff(DateInterval.Second, CDate(AMStart), CDate(Format(mRcd.ldate, "HH:mm:ss"))) >= 0 And DateDiff(DateInterval.Second, CDate(Format(mRcd.ldate, "HH:mm:ss")), CDate(AMStartRndDn)) >= 0 Then
 
                                             dtArrayDate = mRcd.ldate.Date.Add(CDate(AMStartRndDn).TimeOfDay)
 
                                             SendArrayFirst = False
-                                        ElseIf DateDiff(DateInterval.Second, AMEndRndUp, Format(mRcd.ldate, "HH:mm:ss")) >= 0 And DateDiff(DateInterval.Second, Format(mRcd.ldate, "HH:mm:ss"), AMEnd) >= 0 Then
+                                        ElseIf DateDiff(DateInterval.Second, CDate(AMEndRndUp), CDate(Format(mRcd.ldate, "HH:mm:ss"))) >= 0 And DateDiff(DateInterval.Second, CDate(Format(mRcd.ldate, "HH:mm:ss")), CDate(AMEnd)) >= 0 Then
 
                                             dtArrayDate = mRcd.ldate.Date.Add(CDate(AMEndRndUp).TimeOfDay)
 
-                                        ElseIf DateDiff(DateInterval.Second, PMStart, Format(mRcd.ldate, "HH:mm:ss")) >= 0 And DateDiff(DateInterval.Second, Format(mRcd.ldate, "HH:mm:ss"), PMStartRndDn) >= 0 Then
+                                        ElseIf DateDiff(DateInterval.Second, CDate(PMStart), CDate(Format(mRcd.ldate, "HH:mm:ss"))) >= 0 And DateDiff(DateInterval.Second, CDate(Format(mRcd.ldate, "HH:mm:ss")), CDate(PMStartRndDn)) >= 0 Then
 
                                             dtArrayDate = mRcd.ldate.Date.Add(CDate(PMStartRndDn).TimeOfDay)
 
                                             SendArrayFirst = False
-                                        ElseIf DateDiff(DateInterval.Second, PMEndRndUp, Format(mRcd.ldate, "HH:mm:ss")) >= 0 And DateDiff(DateInterval.Second, Format(mRcd.ldate, "HH:mm:ss"), PMEnd) >= 0 Then
+                                        ElseIf DateDiff(DateInterval.Second, CDate(PMEndRndUp), CDate(Format(mRcd.ldate, "HH:mm:ss"))) >= 0 And DateDiff(DateInterval.Second, CDate(Format(mRcd.ldate, "HH:mm:ss")), CDate(PMEnd)) >= 0 Then
 
                                             dtArrayDate = mRcd.ldate.Date.Add(CDate(PMEndRndUp).TimeOfDay)
 
-                                        ElseIf DateDiff(DateInterval.Second, T1Start, Format(mRcd.ldate, "HH:mm:ss")) >= 0 And DateDiff(DateInterval.Second, Format(mRcd.ldate, "HH:mm:ss"), T1StartRndDn) >= 0 Then
+                                        ElseIf DateDiff(DateInterval.Second, CDate(T1Start), CDate(Format(mRcd.ldate, "HH:mm:ss"))) >= 0 And DateDiff(DateInterval.Second, CDate(Format(mRcd.ldate, "HH:mm:ss")), CDate(T1StartRndDn)) >= 0 Then
 
                                             dtArrayDate = mRcd.ldate.Date.Add(CDate(T1StartRndDn).TimeOfDay)
 
                                             SendArrayFirst = False
-                                        ElseIf DateDiff(DateInterval.Second, T1EndRndUp, Format(mRcd.ldate, "HH:mm:ss")) >= 0 And DateDiff(DateInterval.Second, Format(mRcd.ldate, "HH:mm:ss"), T1End) >= 0 Then
+                                        ElseIf DateDiff(DateInterval.Second, CDate(T1EndRndUp), CDate(Format(mRcd.ldate, "HH:mm:ss"))) >= 0 And DateDiff(DateInterval.Second, CDate(Format(mRcd.ldate, "HH:mm:ss")), CDate(T1End)) >= 0 Then
 
                                             dtArrayDate = mRcd.ldate.Date.Add(CDate(T1EndRndUp).TimeOfDay)
 

@@ -74,6 +74,7 @@ Public Class frmJALTALIXLogin
                     SS2IP1 = PMPAdd(6).Trim
                     SS2IP2 = PMPAdd(2).Trim
                     If PMPAdd.Length > 10 Then
+                        SS2FutNotIP = PMPAdd(10).Trim
                     End If
                     SS2IP3 = PMPAdd(4).Trim
                     SS2IP4 = PMPAdd(0).Trim
@@ -116,7 +117,7 @@ Public Class frmJALTALIXLogin
                         If Game_SS2_Address <> "" Then
                             SS2IP2 = Game_SS2_Address
                         Else
-                            SS2IP2 = "http://203.0.113.10:80"
+                            SS2IP2 = ServerUrl("http://203.0.113.10:80")
                         End If
                     End If
 

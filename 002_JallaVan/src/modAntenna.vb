@@ -7,6 +7,12 @@ Imports System.Runtime.InteropServices
 
 Module modAntenna
 
+    ' The type numbers GetSymbolsNew_PMP gives a symbol.
+    Public Enum SymbolType
+        ForeignFutures = 7
+        FxCashRate = 8
+    End Enum
+
 #Region "Define Constant (for FEED)"
 
     ' For SEHK
@@ -819,6 +825,18 @@ L0:
         ' The flag is set whatever StartConnect returns. SSDisConn relies on it to decide which
         ' managers to stop.
         SSConnected1 = True
+    End Sub
+
+    ' Connect to SS 2
+    Public Sub SSConn2()
+        Dim connIDF As String = "-1"
+        If (pmpSsl) Then
+            connIDF = fPmpMgr.StartConnect(SS2IP2.Replace(":80", ":443"), True)
+        Else
+            connIDF = fPmpMgr.StartConnect(SS2IP2, False)
+        End If
+        fConID = connIDF
+        SSConnected2 = True
     End Sub
 
     ' Connect to SS 3

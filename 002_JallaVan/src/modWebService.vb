@@ -5,9 +5,20 @@ Module modWebService
     Public CookiesJALTALIX As System.Net.CookieContainer
     Public CookiesRM As System.Net.CookieContainer
     Public CookiesFFRM As System.Net.CookieContainer
-    Public guidanceAddressArray() As String = {"http://guide.broker.example/ats/fatsip.asp", _
-                                                "http://203.0.113.10/ats/fatsip.asp"}
+    Public guidanceAddressArray() As String = {ServerUrl("http://guide.broker.example/ats/fatsip.asp"), _
+                                                ServerUrl("http://203.0.113.10/ats/fatsip.asp")}
     Public guidanceAddressDelayPenaltyArray() As Integer = {0, 3000}
+
+    ''' <summary>
+    ''' The address the code names, moved to the server of the ServerAddress setting (appSettings
+    ''' in App.config) when one is set: "https://a.example/ATrader/RM.asmx" with
+    ''' "http://127.0.0.1:9300" gives "http://127.0.0.1:9300/ATrader/RM.asmx".
+    ''' </summary>
+    Public Function ServerUrl(ByVal url As String) As String
+        Dim server As String = System.Configuration.ConfigurationManager.AppSettings("ServerAddress")
+        If String.IsNullOrEmpty(server) Then Return url
+        Return server.TrimEnd("/"c) & New Uri(url).PathAndQuery
+    End Function
 
     Public Function ConnectToGuidePage() As String
         Dim i As Integer = 0
@@ -41,7 +52,7 @@ Module modWebService
         Catch ex As System.Net.WebException
             writeLog(Date.Now & " modWebService.ConnectToGuidePage error 1: " & ex.ToString())
         Catch ex As Exception
-            retString = "https://fats.broker.example/ATrader/RM.asmx~:~https://fats.broker.example/FFATrader/FFRM.asmx"
+            retString = ServerUrl("https://fats.broker.example/ATrader/RM.asmx") & "~:~" & ServerUrl("https://fats.broker.example/FFATrader/FFRM.asmx")
             writeLog(Date.Now & " modWebService.ConnectToGuidePage error 2: " & ex.ToString())
         End Try
         Return retString
@@ -60,15 +71,15 @@ Module modWebService
         servAddress = strGuide.Split(Chr(4))
 
         If IsGame = True Then
-            webConn.Url = "https://jaltalix.broker.example/ATrader/rm.asmx"
-            webConnFF.Url = "https://jaltalix.broker.example/FFATrader/FFRM.asmx"
+            webConn.Url = ServerUrl("https://jaltalix.broker.example/ATrader/rm.asmx")
+            webConnFF.Url = ServerUrl("https://jaltalix.broker.example/FFATrader/FFRM.asmx")
         Else
             webConn.Url = servAddress(0)
             webConnFF.Url = servAddress(1)
         End If
         writeLog(Date.Now & " Connect To Web Service: " & webConn.Url)
         writeLog(Date.Now & " Connect To FF Web Service: " & webConnFF.Url)
-        WEBService.Url = "https://jaltalix.broker.example/MSRTNET/JALTALIXService.asmx"
+        WEBService.Url = ServerUrl("https://jaltalix.broker.example/MSRTNET/JALTALIXService.asmx")
         Net.ServicePointManager.SecurityProtocol = Net.SecurityProtocolType.Tls12
         If CookiesJALTALIX Is Nothing Then
             CookiesJALTALIX = New System.Net.CookieContainer

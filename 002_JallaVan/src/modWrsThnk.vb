@@ -26,6 +26,19 @@ Module modWrsThnk
 	
 	Public Const WRS_WRITE_ZEROCHANGESMASK As Short = 512
 
+	Public Enum WRS_MSG
+		MEM_FILECREATINGERROR = 1
+		WRS_SERVERSTARTINGERROR = 2
+		WRS_ALREADYRUNNING = 4
+		WRS_WRITE_RECORDREJECTED = 8
+		WRS_THREADNOTRESPONDED = 16
+		MEM_FILECLOSINGERROR = 32
+		WRS_WRITE_SERVERNOTRUNNING = 64
+		WRS_ANOTHERINSTANCERUNNING = 128
+		WRS_SERVERBLOCKED = 256
+		WRS_WRITE_ZEROCHANGESMASK = 512
+	End Enum
+
 	''' <summary>
 	''' errorCode is ByRef so the library can write a code back. The window handle travels as a
 	''' 32-bit Integer.

@@ -37,6 +37,9 @@ namespace Backend
 
         public int Port { get; }
 
+        /// <summary>Answers a connection whose first line is an HTTP request (the web services share the port).</summary>
+        public Action<Stream, StreamReader, string> Http;
+
         /// <summary>Stores the fields as the topic's last values and pushes them to its subscribers.</summary>
         public void Publish(string topic, IList<KeyValuePair<string, string>> fields)
         {
@@ -72,6 +75,11 @@ namespace Backend
                 string line;
                 while ((line = reader.ReadLine()) != null)
                 {
+                    if (Http != null && line.Contains(" HTTP/"))
+                    {
+                        Http(tcp.GetStream(), reader, line);
+                        break;
+                    }
                     if (line.StartsWith("PUB "))
                     {
                         string[] words = line.Split(new[] { ' ' }, StringSplitOptions.RemoveEmptyEntries);

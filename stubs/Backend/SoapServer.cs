@@ -112,7 +112,7 @@ namespace Backend
                     if (user[2] == "X") return "SX";
                     lock (sessions)
                     {
-                        if (sessions.Any(s => s.Value == login + "|" + Arg("ComputerName")) == false && sessions.Values.Any(v => v.StartsWith(login + "|"))) return "AL";
+                        if (sessions.Values.Any(v => v.StartsWith(login + "|") && v != login + "|" + Arg("ComputerName"))) return "AL";
                         foreach (string old in sessions.Where(s => s.Value.StartsWith(login + "|")).Select(s => s.Key).ToList()) sessions.Remove(old);
                         newSession = Guid.NewGuid().ToString("N");
                         sessions[newSession] = login + "|" + Arg("ComputerName");

@@ -89,6 +89,11 @@ Partial Public Class frmAntenna
         AddHandler ffFeedPmpMgr.OnMsgReceived, New MsgReceivedHandler(AddressOf myUpdateCallBack)
         AddHandler XATSPmpMgr.OnMsgReceived, New MsgReceivedHandler(AddressOf myUpdateCallBack)
         AddHandler IDFUTADVPmpMgr.OnMsgReceived, New MsgReceivedHandler(AddressOf myUpdateCallBack)
+        ' The pricing and order-notification feeds light P and O.
+        AddHandler fPmpMgr.OnConnected, AddressOf pmpConnected
+        AddHandler IDFUTADVPmpMgr.OnConnected, AddressOf pmpConnected
+        AddHandler fPmpMgr.OnClosed, AddressOf pmpConnectionState
+        AddHandler IDFUTADVPmpMgr.OnClosed, AddressOf pmpConnectionState
 
         If ImTop = True Then
             ' NOMOVE and NOSIZE keep the window's position and size, so only its z-order changes.
@@ -166,6 +171,57 @@ L0:
             ' A failed connection attempt closes the whole application, not just the dialog.
             Application.Exit()
         End Try
+    End Sub
+
+    Private Sub pmpConnected(ByVal address As String, ByVal connID As String)
+        pmpConnectionState(connID, 1)
+    End Sub
+
+    ''' <summary>
+    ''' OnConnected comes inside StartConnect, before the caller keeps the connection ID, so the
+    ''' state is routed to updateStatus once the UI thread is free.
+    ''' </summary>
+    Private Sub pmpConnectionState(ByVal connID As String, ByVal state As Integer)
+        BeginInvoke(New Action(Of String, Integer)(AddressOf updateStatus), connID, state)
+    End Sub
+
+    Private Sub menuDiscon_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles menuDiscon.Click
+        If MsgBox(LangStr(112), MsgBoxStyle.YesNo, LangStr(0)) <> MsgBoxResult.Yes Then Exit Sub
+        Disconnect()
+        MsgBox(LangStr(111), 0, LangStr(0))
+    End Sub
+
+    ''' <summary>
+    ''' Ends the quote session: auto-trading, the feeds, history threads, grid and symbols (as
+    ''' Remove all does), the heartbeat and the login, and puts the menus back as before Connect.
+    ''' </summary>
+    Private Sub Disconnect()
+        Try
+            If FATSLogOn Then menuDisconFATS_Click(Nothing, Nothing)
+            menuRmvAll_Click(Nothing, Nothing)
+            HBOn = False
+            HB.Stop()
+            WEBService.LogoutJALTALIX(MSRTloginID)
+        Catch ex As Exception
+            writeLog(Now & " fAntenna.Disconnect error: " & ex.Message)
+        End Try
+        JALTALIXLogOn = False
+        isStatusW = False
+        menuChgPwd.Enabled = True
+        menuMD.Enabled = True
+        mnuDJNews.Enabled = False
+        RefreshEnvironment()
+    End Sub
+
+    Private Sub menuExit_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles menuExit.Click
+        Me.Close()
+    End Sub
+
+    Private Sub frmAntenna_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles MyBase.Closing
+        If JALTALIXLogOn Then Disconnect()
+        SaveIniSetting()
+        SaveLastTrade()
+        StopMetaStockServer()
     End Sub
 
     Public Delegate Sub _delInit()

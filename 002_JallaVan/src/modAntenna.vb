@@ -317,6 +317,12 @@ Module modAntenna
             fChangePwd.Visible = False
             fMonthCode.Visible = False
             fSchSymbol.Visible = False
+
+            ' These dialogs are shown with ShowDialog and hidden, not closed, when done. Under Mono
+            ' a hidden dialog leaves its owner disabled, so hiding gives the owner back its input.
+            For Each dialog As Form In New Form() {fJALTALIXLogin, fFATSLogin, fAddSymbol, fResetSymbol, fChangePwd, fSchSymbol}
+                AddHandler dialog.VisibleChanged, Sub(sender As Object, e As EventArgs) If Not CType(sender, Form).Visible Then CType(sender, Form).Owner.Enabled = True
+            Next
         Catch ex As Exception
             MessageBox.Show("Failed to create the forms. Error: " & ex.Message)
         End Try

@@ -1,6 +1,7 @@
 Imports System.Collections.Specialized
 Imports System.Configuration
 Imports System.Reflection
+Imports System.Linq
 Imports System.Threading
 Imports System.Windows.Forms
 
@@ -22,16 +23,73 @@ Public Class ProgramFixture
         GetType(NameObjectCollectionBase).GetProperty("IsReadOnly", BindingFlags.NonPublic Or BindingFlags.Instance).SetValue(settings, False)
         settings("ServerAddress") = Data.Address
         Dim soap As New Backend.SoapServer(Data, Feed)
-        Dim ui As New Thread(AddressOf modAntenna.Main)
-        ui.SetApartmentState(ApartmentState.STA)
-        ui.IsBackground = True
-        ui.Start()
+        Start()
+    End Sub
+
+    ''' <summary>The program's UI thread; it ends when the main window closes.</summary>
+    Public Shared UiThread As Thread
+
+    Public Sub Start()
+        fAntenna = Nothing
+        UiThread = New Thread(AddressOf modAntenna.Main)
+        UiThread.SetApartmentState(ApartmentState.STA)
+        UiThread.IsBackground = True
+        UiThread.Start()
         WaitFor(Function() fAntenna IsNot Nothing AndAlso fAntenna.IsHandleCreated AndAlso OnUi(Function() fAntenna.Text.Contains(" -v")))
+    End Sub
+
+    ''' <summary>Queues a click on the UI thread without waiting, for what opens a dialog.</summary>
+    Public Shared Sub Click(item As MenuItem)
+        Using ExecutionContext.SuppressFlow()
+            fAntenna.BeginInvoke(New Action(AddressOf item.PerformClick))
+        End Using
+    End Sub
+
+    ''' <summary>Presses the button with that text on the message box the program shows.</summary>
+    Public Shared Sub Answer(buttonText As String)
+        Dim box As Form = Nothing
+        WaitFor(Function()
+                    box = OnUi(Function() Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(f) f.Visible AndAlso f.GetType().Name = "MessageBoxForm"))
+                    Return box IsNot Nothing
+                End Function)
+        OnUi(Function()
+                 Dim b As Button = box.Controls.OfType(Of Button).First(Function(c) c.Text = buttonText)
+                 b.PerformClick()
+                 Return True
+             End Function)
+        WaitFor(Function() Not OnUi(Function() box.Visible))
+    End Sub
+
+    ''' <summary>Server > Connect, logging in with the given user.</summary>
+    Public Shared Sub Connect(user As String, password As String)
+        Click(fAntenna.menuCon)
+        WaitFor(Function() OnUi(Function() fJALTALIXLogin.Visible))
+        OnUi(Function()
+                 fJALTALIXLogin.txtAcct.Text = user
+                 fJALTALIXLogin.txtPwd.Text = password
+                 fJALTALIXLogin.cmdLogin.PerformClick()
+                 Return True
+             End Function)
+    End Sub
+
+    ''' <summary>Add Symbol on the grid's context menu, confirming the symbol typed.</summary>
+    Public Shared Sub AddSymbol(symbol As String)
+        Click(fAntenna.menuAddSym)
+        WaitFor(Function() OnUi(Function() fAddSymbol.Visible))
+        OnUi(Function()
+                 fAddSymbol.txtSymbol.Text = symbol
+                 fAddSymbol.cmdConfirm.PerformClick()
+                 Return True
+             End Function)
     End Sub
 
     ''' <summary>Runs f on the program's UI thread and returns its value.</summary>
     Public Shared Function OnUi(Of T)(f As Func(Of T)) As T
-        Return CType(fAntenna.Invoke(f), T)
+        ' Without the caller's context the call runs in the culture Main gave the UI thread, as a
+        ' user's click there does.
+        Using ExecutionContext.SuppressFlow()
+            Return CType(fAntenna.Invoke(f), T)
+        End Using
     End Function
 
     Public Shared Sub WaitFor(condition As Func(Of Boolean), Optional seconds As Integer = 20)

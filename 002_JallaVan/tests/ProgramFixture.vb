@@ -23,6 +23,8 @@ Public Class ProgramFixture
         GetType(NameObjectCollectionBase).GetProperty("IsReadOnly", BindingFlags.NonPublic Or BindingFlags.Instance).SetValue(settings, False)
         settings("ServerAddress") = Data.Address
         Dim soap As New Backend.SoapServer(Data, Feed)
+        ' Each run starts with no symbol's history loaded before.
+        IO.File.Delete(IO.Path.Combine(Application.StartupPath, "LastData.txt"))
         Start()
     End Sub
 
@@ -72,7 +74,15 @@ Public Class ProgramFixture
              End Function)
     End Sub
 
-    ''' <summary>Add Symbol on the grid's context menu, confirming the symbol typed.</summary>
+    ''' <summary>Server > Disconnect, answering its question and its notice.</summary>
+    Public Shared Sub Disconnect()
+        Click(fAntenna.menuDiscon)
+        Answer("Yes")
+        Answer("OK")
+    End Sub
+
+    ''' <summary>Add Symbol on the grid's context menu, confirming the symbol typed, until its
+    ''' history is loaded.</summary>
     Public Shared Sub AddSymbol(symbol As String)
         Click(fAntenna.menuAddSym)
         WaitFor(Function() OnUi(Function() fAddSymbol.Visible))
@@ -81,6 +91,10 @@ Public Class ProgramFixture
                  fAddSymbol.cmdConfirm.PerformClick()
                  Return True
              End Function)
+        ' The history load ends with frmHisFin on the load's thread; it is closed as its OK does.
+        WaitFor(Function() fHisFin IsNot Nothing AndAlso fHisFin.IsHandleCreated)
+        fHisFin.BeginInvoke(New Action(AddressOf fHisFin.Close))
+        WaitFor(Function() fHisFin Is Nothing)
     End Sub
 
     ''' <summary>Runs f on the program's UI thread and returns its value.</summary>

@@ -17,13 +17,11 @@ Public Class ServerTests
     Public Sub DisconnectEndsTheSessionAndConnectWorksAgain()
         ProgramFixture.Connect("DEMO", "demo1234")
         ProgramFixture.WaitFor(Function() HBOn)
-        ProgramFixture.AddSymbol("HSI")
+        ProgramFixture.AddSymbol("HSIZ6")
         ProgramFixture.WaitFor(Function() ProgramFixture.OnUi(Function() fAntenna.btnStatusP.BackColor = Color.PaleGreen))
-        Assert.Equal("HSI", ProgramFixture.OnUi(Function() fAntenna.fgV.GetData(1, 0)))
+        Assert.Equal("HSIZ6", ProgramFixture.OnUi(Function() fAntenna.fgV.GetData(1, 0)))
 
-        ProgramFixture.Click(fAntenna.menuDiscon)
-        ProgramFixture.Answer("Yes")
-        ProgramFixture.Answer("OK")
+        ProgramFixture.Disconnect()
         Assert.False(JALTALIXLogOn)
         Assert.Equal(1, ProgramFixture.OnUi(Function() fAntenna.fgV.Rows.Count))
         ProgramFixture.WaitFor(Function() ProgramFixture.OnUi(Function() fAntenna.btnStatusP.BackColor = Color.OrangeRed))
@@ -31,9 +29,7 @@ Public Class ServerTests
 
         ProgramFixture.Connect("DEMO", "demo1234")
         ProgramFixture.WaitFor(Function() HBOn)
-        ProgramFixture.Click(fAntenna.menuDiscon)
-        ProgramFixture.Answer("Yes")
-        ProgramFixture.Answer("OK")
+        ProgramFixture.Disconnect()
     End Sub
 
     ''' <summary>Program > Exit saves the display and trading settings and ends the program's UI

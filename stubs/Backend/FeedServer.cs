@@ -2,8 +2,8 @@
 // had here). It speaks the line protocol of stubs/PMPClientAPI/PMPClient.cs, keeps the last field
 // values per topic, answers subscribe, unsubscribe and query, and pushes every published update to
 // the topic's subscribers. A tick is published from the shell with one plain line:
-//   PUB \RealTime\MAINIndex\HSI P1=25000 P17=120
-// (several records may share one line: P1=1 P17=2 P1=3 P17=4 gives two).
+//   PUB \RealTime\HKFE\HSI P11=25000 P17=120 P201=15/12/2026%2010:00:00
+// (values URI-escaped; several records may share one line: P11=1 P17=2 P11=3 P17=4 gives two).
 namespace Backend
 {
     using System;
@@ -25,7 +25,7 @@ namespace Backend
         private int connectionCount;
 
         /// <summary>Every published record with the time it came, oldest first.</summary>
-        public readonly List<Tick> Ticks = new List<Tick>();
+        private readonly List<Tick> Ticks = new List<Tick>();
 
         public FeedServer(int port)
         {
@@ -84,7 +84,7 @@ namespace Backend
                     {
                         string[] words = line.Split(new[] { ' ' }, StringSplitOptions.RemoveEmptyEntries);
                         Publish(words[1], words.Skip(2).Select(w => w.Split(new[] { '=' }, 2))
-                            .Select(p => new KeyValuePair<string, string>(p[0], p.Length > 1 ? p[1] : "")).ToList());
+                            .Select(p => new KeyValuePair<string, string>(p[0], p.Length > 1 ? Uri.UnescapeDataString(p[1]) : "")).ToList());
                         continue;
                     }
                     string[] parts = Array.ConvertAll(line.Split('\t'), Uri.UnescapeDataString);
@@ -130,6 +130,12 @@ namespace Backend
             List<KeyValuePair<string, string>> values = last[topic].Where(f => fids.Count == 0 || fids.Contains(f.Key))
                 .OrderBy(f => int.TryParse(f.Key.Substring(1), out int n) ? n : int.MaxValue).ToList();
             if (values.Count > 0) c.Send(0, topic, values);
+        }
+
+        /// <summary>The ticks published on the symbol's topics, oldest first.</summary>
+        public List<Tick> TicksOf(string symbol)
+        {
+            lock (last) return Ticks.Where(t => t.Topic.EndsWith("\\" + symbol)).ToList();
         }
 
         public class Tick

@@ -7,6 +7,7 @@ namespace Backend
 {
     using System;
     using System.Collections.Generic;
+    using System.Globalization;
     using System.IO;
     using System.Linq;
     using System.Net.Sockets;
@@ -90,6 +91,44 @@ namespace Backend
                 + "</" + call.LocalName + "Result></" + call.LocalName + "Response></soap:Body></soap:Envelope>";
         }
 
+        private const int HisDataChunk = 100;
+
+        /// <summary>
+        /// The ticks published for the symbol after start and up to end, from position seq of its ticks in time order: a
+        /// 10-digit next position (0 when nothing follows), then "price~volume~time~" a tick. The volume is the
+        /// change of the feed's day total; the time is the tick's trade time, d/M/yyyy HH:mm:ss.
+        /// </summary>
+        private string HisData(string symbol, DateTime start, DateTime end, int seq)
+        {
+            var ticks = feed.TicksOf(symbol).Select(t =>
+            {
+                string Field(params string[] fids) => t.Fields.Where(f => fids.Contains(f.Key)).Select(f => f.Value).LastOrDefault();
+                DateTime time = DateTime.TryParseExact(Field("P201", "F208"), "d/M/yyyy HH:mm:ss", CultureInfo.InvariantCulture, DateTimeStyles.None, out DateTime traded) ? traded : t.Time;
+                return new { Time = time, Price = Field("P11", "F011"), DayTotal = long.TryParse(Field("P17", "F017"), out long total) ? total : 0 };
+            }).Where(t => t.Price != null).OrderBy(t => t.Time).ToList();
+            StringBuilder body = new StringBuilder();
+            int next = 0;
+            for (int i = seq; i < ticks.Count && next == 0; i++)
+            {
+                if (ticks[i].Time <= start || ticks[i].Time > end) continue;
+                if (body.Length > 0 && i - seq == HisDataChunk) next = i;
+                else
+                {
+                    long volume = i > 0 && ticks[i - 1].DayTotal > 0 ? ticks[i].DayTotal - ticks[i - 1].DayTotal : 0;
+                    body.Append(ticks[i].Price + "~" + volume + "~" + ticks[i].Time.ToString("d/M/yyyy HH:mm:ss", CultureInfo.InvariantCulture) + "~");
+                }
+            }
+            return next.ToString("D10") + body;
+        }
+
+        private static string OrderTime() => DateTime.Now.ToString("MM/d/yyyy  hh:mm:ss tt", CultureInfo.InvariantCulture);
+
+        /// <summary>Sends the order, in the "|" layout, on the account's order-notification topic.</summary>
+        private void AnnounceOrder(string[] order)
+        {
+            feed.Publish(@"\RealTime\FUTADVNET\" + order[0], new[] { new KeyValuePair<string, string>("P1", string.Join("|", order.Skip(1))) });
+        }
+
         /// <summary>One web method: its answer, as the program's callers parse it.</summary>
         public string Call(string method, Dictionary<string, string> args, string session, ref string newSession)
         {
@@ -169,6 +208,42 @@ namespace Backend
                 case "MetaStock_LogOut":
                     lock (sessions) sessions.Remove(session ?? "");
                     return "T";
+                case "GetHisData":
+                    return HisData(Arg("Symbol"), XmlConvert.ToDateTime(Arg("StartTime"), XmlDateTimeSerializationMode.Local), XmlConvert.ToDateTime(Arg("EndTime"), XmlDateTimeSerializationMode.Local), int.Parse(Arg("StartSeq")));
+                case "InputOrder":
+                    string accode = Arg("accode").ToUpperInvariant();
+                    if (!data.Records("trader").Any(t => t[1] == Arg("pwd") && t[2].Split(',').Contains(accode))) return "-1";
+                    string[] order;
+                    lock (data.Orders)
+                    {
+                        string no = (1000 + data.Orders.Count + 1).ToString();
+                        // The account, then the fields cOrder.createOrder reads: order no, account, contract, order time, buy,
+                        // price, quantity, partial quantity, executed time, status, AE code, reference no, executed price,
+                        // second status, input by, withdrawn by, order type, message.
+                        order = new[] { accode, no, accode, Arg("contract"), OrderTime(), Arg("buy"), Arg("price"), Arg("qty"), "0", "", "OS", Arg("ae"), no, "0", "OG", Arg("inputby"), "", Arg("ordertype"), "" };
+                        data.Orders.Add(order);
+                    }
+                    AnnounceOrder(order);
+                    return order[1];
+                case "ReduceOrder":
+                    lock (data.Orders)
+                    {
+                        order = data.Orders.FirstOrDefault(o => o[1] == Arg("order_no") && o[10] == "OS");
+                        if (order == null) return "0";
+                        int reduce = Math.Min(int.Parse(Arg("reduceQty")), int.Parse(order[7]) - int.Parse(order[8]));
+                        order[8] = (int.Parse(order[8]) + reduce).ToString();
+                        order[16] = Arg("withdrawBy");
+                        if (order[8] == order[7]) order[10] = "WD";
+                        // The withdrawal is its own record, referring to the order it reduces.
+                        string[] withdrawal = (string[])order.Clone();
+                        withdrawal[1] = (1000 + data.Orders.Count + 1).ToString();
+                        withdrawal[8] = reduce.ToString();
+                        withdrawal[9] = OrderTime();
+                        withdrawal[10] = "WD";
+                        data.Orders.Add(withdrawal);
+                        AnnounceOrder(withdrawal);
+                        return withdrawal[1];
+                    }
                 case "RecoverOrders":
                     lock (data.Orders) return string.Join("~:~", data.Orders.Where(o => o[0] == Arg("accode").ToUpperInvariant()).SelectMany(o => o.Skip(1)));
             }

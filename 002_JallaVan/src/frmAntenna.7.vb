@@ -210,7 +210,7 @@ Partial Public Class frmAntenna
                             End If
                             Dim fut As PMPmanager.PMPtopic
                             With fut
-                                .topicName = buffer + SSSrhObj
+                                .topicName = SymbolTopic(buffer, SSSrhObj)
                                 If buffer = MAINIndex Then
                                     .fidJson = "{""fids"":[""F001"",""F011"",""F017"",""F208""]}"
                                 Else
@@ -229,11 +229,7 @@ Partial Public Class frmAntenna
                                 ' Six-digit codes starting with 6, such as "600000", use the
                                 ' CCSEHK_FEED topic prefix instead of the feeder name. "60000"
                                 ' does not match.
-                                If Regex.IsMatch(SSSrhObj, "^6\d{5}$") Then
-                                    .topicName = CCSEHK_FEED + SSSrhObj
-                                Else
-                                    .topicName = buffer + SSSrhObj
-                                End If
+                                .topicName = SymbolTopic(buffer, SSSrhObj)
 
                                 .fidJson = "{""fids"":[""P1"",""P5"",""P12"",""P23"",""P27"",""P31"",""P400"",""P410"",""P201""]}"
                             End With
@@ -248,7 +244,7 @@ Partial Public Class frmAntenna
                             With patsopt
                                 ' Brackets are stripped from the topic name for this feed and the
                                 ' ff feed.
-                                .topicName = buffer + SSSrhObj.Replace("[", "").Replace("]", "")
+                                .topicName = SymbolTopic(buffer, SSSrhObj)
                                 .fidJson = "{""fids"":[""F003"",""F005"",""F006"",""F009"",""F010"",""F033"",""F034"",""F035"",""F036"",""F047"",""F056"",""F057"",""F063"",""F064"",""F100""]}"
 
                             End With
@@ -261,7 +257,7 @@ Partial Public Class frmAntenna
 
                             Dim ffopt As PMPmanager.PMPtopic
                             With ffopt
-                                .topicName = buffer + SSSrhObj.Replace("[", "").Replace("]", "")
+                                .topicName = SymbolTopic(buffer, SSSrhObj)
                                 .fidJson = "{""fids"":[""F003"",""F005"",""F006"",""F009"",""F010"",""F033"",""F034"",""F035"",""F036"",""F047"",""F056"",""F057"",""F063"",""F064"",""F100""]}"
 
                             End With
@@ -275,7 +271,7 @@ Partial Public Class frmAntenna
                             Dim xFX As PMPmanager.PMPtopic
                             With xFX
                                 'fid05, fid06, fid47
-                                .topicName = buffer + ForexMSToWDS(SSSrhObj)
+                                .topicName = SymbolTopic(buffer, SSSrhObj)
                                 .fidJson = "{""fids"":[""FID05"",""FID06"",""FID47""]}"
 
                             End With
@@ -321,7 +317,7 @@ Partial Public Class frmAntenna
             ' Each row builds one topic, which goes into the list for its feed. Rows whose feeder
             ' matches no feed name are skipped.
             Dim dele As PMPmanager.PMPtopic
-            dele.topicName = tempFeedName + objectNameNow
+            dele.topicName = SymbolTopic(tempFeedName, objectNameNow)
             If tempFeedName = fFeedName Or tempFeedName = MAINIndex Then
                 If tempFeedName = MAINIndex Then
                     dele.fidJson = "{""fids"":[""F001"",""F011"",""F017"",""F208""]}"

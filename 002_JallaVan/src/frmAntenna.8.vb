@@ -26,7 +26,7 @@ Partial Public Class frmAntenna
             UnsubscribeCollection = New ArrayList
 
             With tPmpTopic
-                .topicName = feedType + modifySymbol
+                .topicName = SymbolTopic(feedType, modifySymbol)
                 If (feedType = fFeedName Or feedType = MAINIndex) Then
                     If feedType = MAINIndex Then
                         .fidJson = "{""fids"":[""F001"",""F011"",""F017"",""F208""]}"

@@ -192,7 +192,7 @@ Partial Public Class frmAntenna
                 menuRmvSym.Enabled = True
                 ffeed = FindSSFeeder(Syml)
                 Dim tPmpTopic As New PMPmanager.PMPtopic
-                tPmpTopic.topicName = ffeed + Syml
+                tPmpTopic.topicName = SymbolTopic(ffeed, Syml)
                 ' Each feed's connection opens the first time one of its symbols appears. Topics
                 ' are only collected here and subscribed in one batch per manager after the loop.
                 If ffeed = fFeedName Or ffeed = MAINIndex Then
@@ -207,11 +207,6 @@ Partial Public Class frmAntenna
                     tSSfeed1.Add(tPmpTopic)
                 ElseIf ffeed = sFeedName Then
                     If SSConnected1 = False Then SSConn1()
-                    ' On this feed, six-digit symbols starting with 6 take the CCSEHK_FEED prefix
-                    ' instead.
-                    If System.Text.RegularExpressions.Regex.IsMatch(Syml, "^6\d{5}$") Then
-                        tPmpTopic.topicName = CCSEHK_FEED + Syml
-                    End If
                     tPmpTopic.fidJson = "{""fids"":[""P1"",""P5"",""P12"",""P23"",""P27"",""P31"",""P400"",""P410"",""P201""]}"
 
                     tSSfeed2.Add(tPmpTopic)
@@ -227,8 +222,6 @@ Partial Public Class frmAntenna
                     tSSfeed4.Add(tPmpTopic)
                 ElseIf ffeed = XATSFeedName Then
                     If SSConnected5 = False Then SSConn5()
-                    ' Forex topics use the converted symbol rather than Syml.
-                    tPmpTopic.topicName = ffeed + ForexMSToWDS(Syml)
                     tPmpTopic.fidJson = "{""fids"":[""FID05"",""FID06"",""FID47""]}"
                     tSSfeed5.Add(tPmpTopic)
                 End If

@@ -10,9 +10,11 @@ Public Class frmResetSymbol
 	Public lastDate As String
 	Public rowString As Collection
 
-    Private Sub frmResetSymbol_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    ''' <summary>Fills the list each time the form is shown, since Closing empties it.</summary>
+    Private Sub frmResetSymbol_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.VisibleChanged
         Dim FSName As Short
         Dim i As Integer
+        If Not Me.Visible Then Exit Sub
         Me.Text = LangStr(75)
         Me.fgRstSymbol.SetData(0, 0, LangStr(62))
         Me.fgRstSymbol.SetData(0, 1, LangStr(76))

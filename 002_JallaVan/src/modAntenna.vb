@@ -1554,6 +1554,18 @@ L0:
         End Try
     End Function
 
+    ''' <summary>
+    ''' The topic of a symbol on its feed, the one form that subscribing and unsubscribing share:
+    ''' brackets stripped on the pats and foreign-futures feeds, the WDS form on the forex feed, and
+    ''' the CCSEHK_FEED prefix for six-digit codes starting with 6 on the stock feed.
+    ''' </summary>
+    Public Function SymbolTopic(ByVal feed As String, ByVal symbol As String) As String
+        If feed = sFeedName AndAlso System.Text.RegularExpressions.Regex.IsMatch(symbol, "^6\d{5}$") Then Return CCSEHK_FEED + symbol
+        If feed = patsFeedName OrElse feed = ffFeedName Then Return feed + symbol.Replace("[", "").Replace("]", "")
+        If feed = XATSFeedName Then Return feed + ForexMSToWDS(symbol)
+        Return feed + symbol
+    End Function
+
     Public Function ForexMSToWDS(ByVal MSSymbol As String) As String
         Try
             ' This is a reverse lookup by linear scan. When several keys map to the same code, the

@@ -32,18 +32,37 @@ Public Class ServerTests
         ProgramFixture.Disconnect()
     End Sub
 
-    ''' <summary>Program > Exit saves the display and trading settings and ends the program's UI
-    ''' thread; the program is then started again for the other tests.</summary>
+    ''' <summary>Traditional Chinese relabels the menus; the language, delay 20 and always-on-top
+    ''' checks follow the clicks; Program > Exit saves them (Display.cfg) and the trading
+    ''' settings (LastTrade.txt) and ends the program's UI thread; the next start reads them back.</summary>
     <Fact>
-    Public Sub ExitSavesTheSettingsAndEndsTheProgram()
+    Public Sub ExitSavesTheSettingsForTheNextStart()
         Dim display As String = Path.Combine(Application.StartupPath, "Display.cfg")
         Dim lastTrade As String = Path.Combine(Application.StartupPath, "LastTrade.txt")
-        File.Delete(display)
         File.Delete(lastTrade)
+        Dim checks As Func(Of Boolean()) = Function() ProgramFixture.OnUi(Function() New Boolean() {fAntenna.menuTC.Checked, fAntenna.menu20.Checked, fAntenna.menuTop.Checked})
+        ProgramFixture.OnUi(Function()
+                                fAntenna.menuTC.PerformClick()
+                                fAntenna.menu20.PerformClick()
+                                fAntenna.menuTop.PerformClick()
+                                Return True
+                            End Function)
+        Assert.Equal("退出", ProgramFixture.OnUi(Function() fAntenna.menuExit.Text))
+        Assert.Equal({True, True, True}, checks())
+
         ProgramFixture.Click(fAntenna.menuExit)
         Assert.True(program.UiThread.Join(20000))
-        Assert.True(File.Exists(display))
+        Assert.Equal({"1", "1", "1"}, File.ReadAllLines(display))
         Assert.True(File.Exists(lastTrade))
+
         program.Start()
+        Assert.Equal({True, True, True}, checks())
+        ProgramFixture.OnUi(Function()
+                                fAntenna.menuEng.PerformClick()
+                                fAntenna.menu10.PerformClick()
+                                fAntenna.menuTop.PerformClick()
+                                Return True
+                            End Function)
+        Assert.Equal("Exit", ProgramFixture.OnUi(Function() fAntenna.menuExit.Text))
     End Sub
 End Class

@@ -1,0 +1,78 @@
+Imports System.Collections.Concurrent
+Imports System.Collections.Generic
+Imports System.IO
+Imports System.Windows.Forms
+
+<Collection("program")>
+Public Class SymbolTests
+    Private ReadOnly program As ProgramFixture
+
+    Public Sub New(program As ProgramFixture)
+        Me.program = program
+    End Sub
+
+    Private Shared Function Field(id As String, value As String) As List(Of KeyValuePair(Of String, String))
+        Return New List(Of KeyValuePair(Of String, String)) From {New KeyValuePair(Of String, String)(id, value)}
+    End Function
+
+    ''' <summary>Remove symbol drops the row and unsubscribes the topic it was subscribed on (for a
+    ''' 6xxxxx stock, the CCSEHK feed's), so the feed stops sending it.</summary>
+    <Fact>
+    Public Sub RemoveSymbolStopsItsFeed()
+        ProgramFixture.Connect("DEMO", "demo1234")
+        ProgramFixture.WaitFor(Function() HBOn)
+        ProgramFixture.AddSymbol("600000")
+        Dim received As New ConcurrentQueue(Of String)
+        AddHandler sPmpMgr.OnMsgReceived, Sub(c, topic, fid, value) received.Enqueue(fid)
+        program.Feed.Publish(CCSEHK_FEED & "600000", Field("P5", "8.5"))
+        ProgramFixture.WaitFor(Function() received.Contains("P5"))
+
+        ProgramFixture.OnUi(Function()
+                                fAntenna.fgV.Select(1, 0)
+                                fAntenna.menuRmvSym.PerformClick()
+                                Return True
+                            End Function)
+        Assert.Equal(1, ProgramFixture.OnUi(Function() fAntenna.fgV.Rows.Count))
+        Threading.Thread.Sleep(500)
+        received = New ConcurrentQueue(Of String)
+        AddHandler sPmpMgr.OnMsgReceived, Sub(c, topic, fid, value) received.Enqueue(fid)
+        program.Feed.Publish(CCSEHK_FEED & "600000", Field("P5", "8.6"))
+        Threading.Thread.Sleep(1000)
+        Assert.Empty(received)
+        ProgramFixture.Disconnect()
+    End Sub
+
+    ''' <summary>Save set writes the grid's symbols to SymSet.txt; after Remove all, Load set
+    ''' rebuilds the grid from it, and Reset symbol lists LastData.txt every time it opens.</summary>
+    <Fact>
+    Public Sub SavedSetLoadsBackAndResetSymbolListsLastData()
+        ProgramFixture.Connect("DEMO", "demo1234")
+        ProgramFixture.WaitFor(Function() HBOn)
+        ProgramFixture.AddSymbol("MHIZ6")
+        ProgramFixture.Click(fAntenna.menuSSym1)
+        ProgramFixture.Answer("OK")
+        Assert.Equal({"""MHIZ6"""}, File.ReadAllLines(Path.Combine(Application.StartupPath, "SymSet.txt")))
+
+        ProgramFixture.OnUi(Function()
+                                fAntenna.menuRmvAll.PerformClick()
+                                Return True
+                            End Function)
+        Assert.Equal(1, ProgramFixture.OnUi(Function() fAntenna.fgV.Rows.Count))
+        For pass As Integer = 1 To 2
+            ProgramFixture.Click(fAntenna.menuRsrSym)
+            ProgramFixture.WaitFor(Function() ProgramFixture.OnUi(Function() fResetSymbol.Visible))
+            Assert.Contains("MHIZ6", ProgramFixture.OnUi(Function() Enumerable.Range(1, fResetSymbol.fgRstSymbol.Rows.Count - 1).Select(Function(r) CStr(fResetSymbol.fgRstSymbol.GetData(r, 0))).ToList()))
+            ProgramFixture.OnUi(Function()
+                                    fResetSymbol.Close()
+                                    Return True
+                                End Function)
+        Next
+
+        ProgramFixture.Click(fAntenna.menuLSym1)
+        ProgramFixture.WaitFor(Function() fHisFin IsNot Nothing AndAlso fHisFin.IsHandleCreated)
+        fHisFin.BeginInvoke(New Action(AddressOf fHisFin.Close))
+        ProgramFixture.WaitFor(Function() fHisFin Is Nothing)
+        Assert.Equal("MHIZ6", ProgramFixture.OnUi(Function() fAntenna.fgV.GetData(1, 0)))
+        ProgramFixture.Disconnect()
+    End Sub
+End Class

@@ -23,7 +23,8 @@ Public Class ProgramFixture
         GetType(NameObjectCollectionBase).GetProperty("IsReadOnly", BindingFlags.NonPublic Or BindingFlags.Instance).SetValue(settings, False)
         settings("ServerAddress") = Data.Address
         Dim soap As New Backend.SoapServer(Data, Feed)
-        ' Each run starts with no symbol's history loaded before.
+        ' Each run starts with the default display and no symbol's history loaded before.
+        IO.File.Delete(IO.Path.Combine(Application.StartupPath, "Display.cfg"))
         IO.File.Delete(IO.Path.Combine(Application.StartupPath, "LastData.txt"))
         Start()
     End Sub

@@ -416,7 +416,7 @@ Partial Public Class frmAntenna
                                                         upOrderPrice = CInt(ts.A5 + ts.BAdj)
                                                 End Select
                                                 If TestingMode = True Then
-                                                    writeTradeLog(Now & ": " & UCase(TradingAcct), ts.symbol & "   " & upOrderPrice & "   B   " & ts.BQ & "   " & "Fake   PopUP ID : " & hwin)
+                                                    writeTradeLog(Now & ": " & UCase(TradingAcct), ts.symbol & "   " & upOrderPrice & "   B   " & Q & "   " & "Fake   PopUP ID : " & hwin)
                                                 Else
                                                     ' This sends a buy of Q priced from selA and BAdj,
                                                     ' the same price rule as a long entry.
@@ -468,7 +468,7 @@ Partial Public Class frmAntenna
                                                 upOrderPrice = CInt(ts.A5 + ts.BAdj)
                                         End Select
                                         If TestingMode = True Then
-                                            writeTradeLog(Now & ": " & UCase(TradingAcct), ts.symbol & "   " & upOrderPrice & "   B   " & ts.BQ & "   " & "Fake   PopUP ID : " & hwin)
+                                            writeTradeLog(Now & ": " & UCase(TradingAcct), ts.symbol & "   " & upOrderPrice & "   B   " & Q & "   " & "Fake   PopUP ID : " & hwin)
                                         Else
                                             orderReference = modWebService.webConn.InputOrder(UCase(TradingAcct), ts.symbol, fmth, fyear, "HKFE_F", 1, upOrderPrice, Q, fb.AECode, 1, FATSloginID & "~Meta", 1, FATSPwd, OURLIMITORDER, createUniqueKey, "NC")
                                             If orderReference > 0 Then      ' 2007-05-31
@@ -700,7 +700,7 @@ Partial Public Class frmAntenna
                                                         upOrderPrice = CInt(ts.B5 + ts.AAdj)
                                                 End Select
                                                 If TestingMode = True Then
-                                                    writeTradeLog(Now & ": " & UCase(TradingAcct), ts.symbol & "   " & upOrderPrice & "   A   " & ts.AQ & "   " & "Fake   PopUP ID : " & hwin)
+                                                    writeTradeLog(Now & ": " & UCase(TradingAcct), ts.symbol & "   " & upOrderPrice & "   A   " & Q & "   " & "Fake   PopUP ID : " & hwin)
                                                 Else
                                                     orderReference = modWebService.webConn.InputOrder(UCase(TradingAcct), ts.symbol, fmth, fyear, "HKFE_F", 0, upOrderPrice, Q, fb.AECode, 1, FATSloginID & "~Meta", 0, FATSPwd, OURLIMITORDER, createUniqueKey, "NC")
                                                     If orderReference > 0 Then      ' 2007-05-31
@@ -751,7 +751,7 @@ Partial Public Class frmAntenna
                                                 upOrderPrice = CInt(ts.B5 + ts.AAdj)
                                         End Select
                                         If TestingMode = True Then
-                                            writeTradeLog(Now & ": " & UCase(TradingAcct), ts.symbol & "   " & upOrderPrice & "   A   " & ts.AQ & "   " & "Fake   PopUP ID : " & hwin)
+                                            writeTradeLog(Now & ": " & UCase(TradingAcct), ts.symbol & "   " & upOrderPrice & "   A   " & Q & "   " & "Fake   PopUP ID : " & hwin)
                                         Else
                                             orderReference = modWebService.webConn.InputOrder(UCase(TradingAcct), ts.symbol, fmth, fyear, "HKFE_F", 0, upOrderPrice, Q, fb.AECode, 1, FATSloginID & "~Meta", 0, FATSPwd, OURLIMITORDER, createUniqueKey, "NC")
                                             If orderReference > 0 Then      ' 2007-05-31

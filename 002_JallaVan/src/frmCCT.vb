@@ -113,11 +113,11 @@ Public Class frmCCT
                             Case 5
                                 Price = TradeStatus.A5 + TradeStatus.BAdj
                         End Select
-                        ' In testing mode the order is logged as "Fake" with BQ and nothing is
+                        ' In testing mode the order is logged as "Fake" with Qty and nothing is
                         ' sent.
                         If TestingMode Then
                             writeTradeLog(Now & ": " & UCase(TradingAcct), TradeStatus.symbol & _
-                            "   " & Price & "   B   " & TradeStatus.BQ & "   Fake" _
+                            "   " & Price & "   B   " & Qty & "   Fake" _
                             & "   PopUP ID : " & hwin)
 
                         Else
@@ -166,7 +166,7 @@ Public Class frmCCT
                         End Select
 
                         If TestingMode Then
-                            writeTradeLog(Now & ": " & UCase(TradingAcct), .symbol & "   " & Price & "   A   " & .AQ & "   Fake" _
+                            writeTradeLog(Now & ": " & UCase(TradingAcct), .symbol & "   " & Price & "   A   " & Qty & "   Fake" _
                             & "   PopUP ID : " & hwin)
                         Else
                             ' Mirror of the bid-side check. The third limit is the net short
@@ -214,7 +214,7 @@ Public Class frmCCT
                         Case 5
                             Price = TradeStatus.A5 + TradeStatus.BAdj
                     End Select
-                    writeTradeLog(Now & ": " & UCase(TradingAcct), TradeStatus.symbol & "   " & Price & "   B   " & TradeStatus.BQ & "   Fake" _
+                    writeTradeLog(Now & ": " & UCase(TradingAcct), TradeStatus.symbol & "   " & Price & "   B   " & Qty & "   Fake" _
                     & "   PopUP ID : " & hwin)
                 Else
                     Select Case TradeStatus.selB
@@ -229,7 +229,7 @@ Public Class frmCCT
                         Case 5
                             Price = TradeStatus.B5 + TradeStatus.AAdj
                     End Select
-                    writeTradeLog(Now & ": " & UCase(TradingAcct), TradeStatus.symbol & "   " & Price & "   A   " & TradeStatus.AQ & "   Fake" _
+                    writeTradeLog(Now & ": " & UCase(TradingAcct), TradeStatus.symbol & "   " & Price & "   A   " & Qty & "   Fake" _
                     & "   PopUP ID : " & hwin)
                 End If
             End If

@@ -506,6 +506,7 @@ L0:
         inTs.CCTEnabled = ts.CCTEnabled
         inTs.AutoAct = ts.AutoAct
         inTs.Countdown = ts.Countdown
+        inTs.PlaySound = ts.PlaySound
     End Sub
 
     Public Function getTrade(ByVal sym As String) As cTradingStatus

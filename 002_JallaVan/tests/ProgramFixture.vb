@@ -63,6 +63,11 @@ Public Class ProgramFixture
         WaitFor(Function() Not OnUi(Function() box.Visible))
     End Sub
 
+    ''' <summary>Presses the button on the message box the program shows at this moment, if any.</summary>
+    Public Shared Sub AnswerIfShown(buttonText As String)
+        If OnUi(Function() Application.OpenForms.Cast(Of Form).Any(Function(f) f.Visible AndAlso f.GetType().Name = "MessageBoxForm")) Then Answer(buttonText)
+    End Sub
+
     ''' <summary>Server > Connect, logging in with the given user.</summary>
     Public Shared Sub Connect(user As String, password As String)
         Click(fAntenna.menuCon)

@@ -61,6 +61,9 @@ Public Class SymbolTests
         For pass As Integer = 1 To 2
             ProgramFixture.Click(fAntenna.menuRsrSym)
             ProgramFixture.WaitFor(Function() ProgramFixture.OnUi(Function() fResetSymbol.Visible))
+            ' While a loaded symbol's history is not marked loaded, the form first warns that
+            ' Update waits for it.
+            ProgramFixture.AnswerIfShown("OK")
             Assert.Contains("MHIZ6", ProgramFixture.OnUi(Function() Enumerable.Range(1, fResetSymbol.fgRstSymbol.Rows.Count - 1).Select(Function(r) CStr(fResetSymbol.fgRstSymbol.GetData(r, 0))).ToList()))
             ProgramFixture.OnUi(Function()
                                     fResetSymbol.Close()

@@ -220,7 +220,9 @@ namespace Backend
                         // The account, then the fields cOrder.createOrder reads: order no, account, contract, order time, buy,
                         // price, quantity, partial quantity, executed time, status, AE code, reference no, executed price,
                         // second status, input by, withdrawn by, order type, message.
-                        order = new[] { accode, no, accode, Arg("contract"), OrderTime(), Arg("buy"), Arg("price"), Arg("qty"), "0", "", "OS", Arg("ae"), no, "0", "OG", Arg("inputby"), "", Arg("ordertype"), "" };
+                        // An order entered as "<login>~Meta" is the charting program's, filed as input by "MetaStock".
+                        string inputBy = Arg("inputby").EndsWith("~Meta") ? "MetaStock" : Arg("inputby");
+                        order = new[] { accode, no, accode, Arg("contract"), OrderTime(), Arg("buy"), Arg("price"), Arg("qty"), "0", "", "OS", Arg("ae"), no, "0", "OG", inputBy, "", Arg("ordertype"), "" };
                         data.Orders.Add(order);
                     }
                     AnnounceOrder(order);

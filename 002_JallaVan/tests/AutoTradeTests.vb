@@ -42,7 +42,7 @@ Public Class AutoTradeTests
                                             GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(fAntenna.fgV, {EventArgs.Empty})
                                         End Sub))
         ProgramFixture.Answer("Yes")
-        Assert.True(getTrade("HSIZ6").isTrading)
+        ProgramFixture.WaitFor(Function() getTrade("HSIZ6").isTrading)
 
         Dim charting As String = Path.Combine(Path.GetTempPath(), "MSWIN")
         File.Copy("/bin/sleep", charting, True)
@@ -63,7 +63,7 @@ Public Class AutoTradeTests
 
         ProgramFixture.Click(fAntenna.menuDisconFATS)
         ProgramFixture.Answer("OK")
-        Assert.Equal("WD", order(10))
+        ProgramFixture.WaitFor(Function() order(10) = "WD")
         Assert.False(getTrade("HSIZ6").isTrading)
         ProgramFixture.Disconnect()
     End Sub

@@ -12,6 +12,7 @@ Imports System.Windows.Forms
 ''' </summary>
 Public Class ProgramFixture
     Public ReadOnly Feed As New Backend.FeedServer(9311)
+    Public ReadOnly Soap As Backend.SoapServer
     Public ReadOnly Data As New Backend.BackendData(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "backend.txt"))
 
     Public Sub New()
@@ -22,7 +23,7 @@ Public Class ProgramFixture
         Dim settings As NameValueCollection = ConfigurationManager.AppSettings
         GetType(NameObjectCollectionBase).GetProperty("IsReadOnly", BindingFlags.NonPublic Or BindingFlags.Instance).SetValue(settings, False)
         settings("ServerAddress") = Data.Address
-        Dim soap As New Backend.SoapServer(Data, Feed)
+        Soap = New Backend.SoapServer(Data, Feed)
         ' Each run starts with the default display and no symbol's history loaded before.
         IO.File.Delete(IO.Path.Combine(Application.StartupPath, "Display.cfg"))
         IO.File.Delete(IO.Path.Combine(Application.StartupPath, "LastData.txt"))
@@ -48,25 +49,41 @@ Public Class ProgramFixture
         End Using
     End Sub
 
-    ''' <summary>Presses the button with that text on the message box the program shows.</summary>
-    Public Shared Sub Answer(buttonText As String)
+    Public Shared Sub Click(button As Button)
+        Using ExecutionContext.SuppressFlow()
+            button.BeginInvoke(New Action(AddressOf button.PerformClick))
+        End Using
+    End Sub
+
+    ''' <summary>Presses the button with that text on the message box the program shows, and
+    ''' returns the message.</summary>
+    Public Shared Function Answer(buttonText As String) As String
         Dim box As Form = Nothing
         WaitFor(Function()
-                    box = OnUi(Function() Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(f) f.Visible AndAlso f.GetType().Name = "MessageBoxForm"))
+                    box = MessageBoxShown()
                     Return box IsNot Nothing
                 End Function)
-        OnUi(Function()
-                 Dim b As Button = box.Controls.OfType(Of Button).First(Function(c) c.Text = buttonText)
-                 b.PerformClick()
-                 Return True
-             End Function)
-        WaitFor(Function() Not OnUi(Function() box.Visible))
-    End Sub
+        ' Called on the box itself: over a modal dialog, calls to the main window wait.
+        Using ExecutionContext.SuppressFlow()
+            box.Invoke(New Action(AddressOf box.Controls.OfType(Of Button).First(Function(c) c.Text = buttonText).PerformClick))
+        End Using
+        WaitFor(Function() Not box.Visible)
+        ' The box's text, which Mono's message box keeps in a field of its own.
+        Return CStr(box.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(box))
+    End Function
 
     ''' <summary>Presses the button on the message box the program shows at this moment, if any.</summary>
     Public Shared Sub AnswerIfShown(buttonText As String)
-        If OnUi(Function() Application.OpenForms.Cast(Of Form).Any(Function(f) f.Visible AndAlso f.GetType().Name = "MessageBoxForm")) Then Answer(buttonText)
+        If MessageBoxShown() IsNot Nothing Then Answer(buttonText)
     End Sub
+
+    Private Shared Function MessageBoxShown() As Form
+        Try
+            Return Application.OpenForms.Cast(Of Form).ToArray().LastOrDefault(Function(f) f.Visible AndAlso f.GetType().Name = "MessageBoxForm")
+        Catch ex As InvalidOperationException
+            Return Nothing
+        End Try
+    End Function
 
     ''' <summary>Server > Connect, logging in with the given user.</summary>
     Public Shared Sub Connect(user As String, password As String)

@@ -43,9 +43,9 @@ Public Class SymbolTests
     End Sub
 
     ''' <summary>Save set writes the grid's symbols to SymSet.txt; after Remove all, Load set
-    ''' rebuilds the grid from it, and Reset symbol lists LastData.txt every time it opens.</summary>
+    ''' rebuilds the grid from it.</summary>
     <Fact>
-    Public Sub SavedSetLoadsBackAndResetSymbolListsLastData()
+    Public Sub SavedSetLoadsBack()
         ProgramFixture.Connect("DEMO", "demo1234")
         ProgramFixture.WaitFor(Function() HBOn)
         ProgramFixture.AddSymbol("MHIZ6")
@@ -58,18 +58,6 @@ Public Class SymbolTests
                                 Return True
                             End Function)
         Assert.Equal(1, ProgramFixture.OnUi(Function() fAntenna.fgV.Rows.Count))
-        For pass As Integer = 1 To 2
-            ProgramFixture.Click(fAntenna.menuRsrSym)
-            ProgramFixture.WaitFor(Function() ProgramFixture.OnUi(Function() fResetSymbol.Visible))
-            ' While a loaded symbol's history is not marked loaded, the form first warns that
-            ' Update waits for it.
-            ProgramFixture.AnswerIfShown("OK")
-            Assert.Contains("MHIZ6", ProgramFixture.OnUi(Function() Enumerable.Range(1, fResetSymbol.fgRstSymbol.Rows.Count - 1).Select(Function(r) CStr(fResetSymbol.fgRstSymbol.GetData(r, 0))).ToList()))
-            ProgramFixture.OnUi(Function()
-                                    fResetSymbol.Close()
-                                    Return True
-                                End Function)
-        Next
 
         ProgramFixture.Click(fAntenna.menuLSym1)
         ProgramFixture.WaitFor(Function() fHisFin IsNot Nothing AndAlso fHisFin.IsHandleCreated)

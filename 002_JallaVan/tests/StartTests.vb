@@ -13,7 +13,7 @@ Public Class StartTests
         Assert.True(ProgramFixture.OnUi(Function() fAntenna.Visible))
         Assert.True(MetaServerOn)
         Assert.Equal("2.2.0.0", WEBService.GetVersion())
-        Assert.Null(fUpdateNotification)
+        Assert.True(fUpdateNotification Is Nothing OrElse Not ProgramFixture.OnUi(Function() fUpdateNotification.Visible))
     End Sub
 
     ''' <summary>Options > Month code shows the call, put and futures letters under the labels of
@@ -31,6 +31,26 @@ Public Class StartTests
             Assert.Equal("Z", fMonthCode.fgMonthCode.GetData(12, 3))
         Finally
             ProgramFixture.OnUi(Function() fMonthCode.Visible = False)
+        End Try
+    End Sub
+
+    ''' <summary>With a newer version on the quote service, the next start opens the update
+    ''' notice.</summary>
+    <Fact>
+    Public Sub NewerVersionOnTheServerOpensTheUpdateNotice()
+        Dim version As String() = program.Data.Records("version").First()
+        version(0) = "2.3.0.0"
+        Try
+            ProgramFixture.Click(fAntenna.menuExit)
+            Assert.True(ProgramFixture.UiThread.Join(20000))
+            program.Start()
+            ProgramFixture.WaitFor(Function() fUpdateNotification IsNot Nothing AndAlso ProgramFixture.OnUi(Function() fUpdateNotification.Visible))
+            ProgramFixture.OnUi(Function()
+                                    fUpdateNotification.Close()
+                                    Return True
+                                End Function)
+        Finally
+            version(0) = "2.2.0.0"
         End Try
     End Sub
 End Class

@@ -48,4 +48,28 @@ Public Class PriceTests
         Assert.Contains("""HSIF7""", IO.File.ReadAllText(IO.Path.Combine(Windows.Forms.Application.StartupPath, "LastData.txt")))
         ProgramFixture.Disconnect()
     End Sub
+
+    ''' <summary>A trade inside the opening minute of a session is held in the AO buffer, on the
+    ''' rounded-down minute less one; the next trade in the session sends the held one first, then
+    ''' itself one minute earlier, each price scaled by 1000 with the change of the day total as
+    ''' volume.</summary>
+    <Fact>
+    Public Sub OpeningMinuteTradesWaitForTheNextTrade()
+        ProgramFixture.Connect("DEMO", "demo1234")
+        ProgramFixture.WaitFor(Function() HBOn)
+        ProgramFixture.AddSymbol("MHIZ6")
+        Dim trades As String = IO.Path.Combine(Environment.CurrentDirectory, "charting", "trades.txt")
+        IO.File.Delete(trades)
+        Dim day As String = Now.ToString("d/M/yyyy", Globalization.CultureInfo.InvariantCulture)
+        For Each tick As String() In {New String() {"25000", "09:15:05", "100"}, New String() {"25010", "09:15:10", "110"}, New String() {"25020", "09:15:20", "130"}}
+            program.Feed.Publish("\RealTime\HKFE\MHIZ6", Fields("P11", tick(0), "P201", day & " " & tick(1), "P17", tick(2)))
+        Next
+        ProgramFixture.WaitFor(Function() colAOBuffer.Count = 1)
+        Assert.False(IO.File.Exists(trades))
+        program.Feed.Publish("\RealTime\HKFE\MHIZ6", Fields("P11", "25030", "P201", day & " 10:00:00", "P17", "150"))
+        ProgramFixture.WaitFor(Function() IO.File.Exists(trades) AndAlso IO.File.ReadAllLines(trades).Length = 2)
+        Dim today As String = Now.ToString("yyyy-MM-dd")
+        Assert.Equal({"MHIZ6 25020000 1000 10 0 " & today & " 09:14:59", "MHIZ6 25030000 1000 20 0 " & today & " 09:59:00"}, IO.File.ReadAllLines(trades))
+        ProgramFixture.Disconnect()
+    End Sub
 End Class

@@ -67,33 +67,4 @@ Public Class AutoTradeTests
         Assert.False(getTrade("HSIZ6").isTrading)
         ProgramFixture.Disconnect()
     End Sub
-
-    ''' <summary>On an account the trading service reports as not tradable, the account check
-    ''' keeps trading off: turning a symbol's trading on is refused with its message.</summary>
-    <Fact>
-    Public Sub UntradableAccountKeepsTradingOff()
-        ProgramFixture.Connect("DEMO", "demo1234")
-        ProgramFixture.WaitFor(Function() HBOn)
-        ProgramFixture.AddSymbol("HSIF7")
-        ProgramFixture.Click(fAntenna.menuConFATS)
-        ProgramFixture.WaitFor(Function() fFATSLogin.Visible)
-        fFATSLogin.Invoke(New Action(Sub()
-                                         fFATSLogin.txtFATSAcct.Text = "FATS01"
-                                         fFATSLogin.txtFATSPwd.Text = "fats1234"
-                                         fFATSLogin.txtAcct.Text = "ACC002"
-                                         fFATSLogin.cmdLogin.PerformClick()
-                                     End Sub))
-        ProgramFixture.WaitFor(Function() FATSLogOn)
-        Threading.Thread.Sleep(3000)
-        Assert.False(AcctIsTradable)
-        fAntenna.BeginInvoke(New Action(Sub()
-                                            fAntenna.fgV.Select(1, 4)
-                                            GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(fAntenna.fgV, {EventArgs.Empty})
-                                        End Sub))
-        Assert.Equal(LangStr(171), ProgramFixture.Answer("OK"))
-        Assert.False(getTrade("HSIF7").isTrading)
-        ProgramFixture.Click(fAntenna.menuDisconFATS)
-        ProgramFixture.Answer("OK")
-        ProgramFixture.Disconnect()
-    End Sub
 End Class

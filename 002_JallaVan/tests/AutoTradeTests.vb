@@ -20,10 +20,8 @@ Public Class AutoTradeTests
     <Fact>
     Public Sub AlertBecomesAnOrderAndDisconnectFatsWithdrawsIt()
         ProgramFixture.Connect("DEMO", "demo1234")
-        ProgramFixture.WaitFor(Function() HBOn)
         ProgramFixture.AddSymbol("HSIZ6")
-        program.Feed.Publish("\RealTime\HKFE\HSIZ6", New List(Of KeyValuePair(Of String, String)) From {
-            New KeyValuePair(Of String, String)("P400", "25000"), New KeyValuePair(Of String, String)("P410", "25010")})
+        program.Feed.Publish("\RealTime\HKFE\HSIZ6", ProgramFixture.Fields("P400", "25000", "P410", "25010"))
 
         ProgramFixture.Click(fAntenna.menuConFATS)
         ProgramFixture.WaitFor(Function() ProgramFixture.OnUi(Function() fFATSLogin.Visible))

@@ -13,7 +13,6 @@ Public Class LoginTests
     <Fact>
     Public Sub HeartbeatLogsInAgainWhenTheSessionIsLost()
         ProgramFixture.Connect("DEMO", "demo1234")
-        ProgramFixture.WaitFor(Function() HBOn)
         Dim sessions As Object = GetType(Backend.SoapServer).GetField("sessions", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(program.Soap)
         sessions.Clear()
         Assert.Equal("F", WEBService.HeartBeat())
@@ -27,7 +26,6 @@ Public Class LoginTests
     <Fact>
     Public Sub ConnectLoadsTheTimetableAndHolidaysForTheLastTradingDay()
         ProgramFixture.Connect("DEMO", "demo1234")
-        ProgramFixture.WaitFor(Function() HBOn)
         Assert.Equal({"09:15:00", "09:15:59", "16:30:00", "03:00:00"}, {AMStart, AMStartRndDn, PMEnd, T1End})
         Dim walked As Date = ProgramFixture.OnUi(Function()
                                                      Dim today As Date = SvrDateToday, last As Date = LastTradingDate

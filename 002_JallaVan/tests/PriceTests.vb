@@ -8,22 +8,13 @@ Public Class PriceTests
         Me.program = program
     End Sub
 
-    Private Shared Function Fields(ParamArray pairs As String()) As List(Of KeyValuePair(Of String, String))
-        Dim list As New List(Of KeyValuePair(Of String, String))
-        For i As Integer = 0 To pairs.Length - 1 Step 2
-            list.Add(New KeyValuePair(Of String, String)(pairs(i), pairs(i + 1)))
-        Next
-        Return list
-    End Function
-
     ''' <summary>A tick published on the feed for a subscribed symbol updates its grid row.</summary>
     <Fact>
     Public Sub TickUpdatesTheGridRow()
         ProgramFixture.Connect("DEMO", "demo1234")
-        ProgramFixture.WaitFor(Function() HBOn)
         ProgramFixture.AddSymbol("HSIZ6")
         ProgramFixture.WaitFor(Function() ProgramFixture.OnUi(Function() fAntenna.btnStatusP.BackColor = Drawing.Color.PaleGreen))
-        program.Feed.Publish("\RealTime\HKFE\HSIZ6", Fields("P11", "25030", "P400", "25025", "P410", "25035"))
+        program.Feed.Publish("\RealTime\HKFE\HSIZ6", ProgramFixture.Fields("P11", "25030", "P400", "25025", "P410", "25035"))
         ProgramFixture.WaitFor(Function() ProgramFixture.OnUi(Function() CStr(fAntenna.fgV.GetData(1, 1))) = "25030")
         Assert.Equal(New Object() {"25025", "25035"}, ProgramFixture.OnUi(Function() New Object() {fAntenna.fgV.GetData(1, 2), fAntenna.fgV.GetData(1, 3)}))
         ProgramFixture.Disconnect()
@@ -35,12 +26,11 @@ Public Class PriceTests
     <Fact>
     Public Sub AddingASymbolBackFillsItsHistory()
         Dim day As String = Now.ToString("d/M/yyyy", Globalization.CultureInfo.InvariantCulture)
-        program.Feed.Publish("\RealTime\HKFE\HSIF7", Fields("P11", "25100", "P17", "100", "P201", day & " 10:00:00"))
-        program.Feed.Publish("\RealTime\HKFE\HSIF7", Fields("P11", "25110", "P17", "130", "P201", day & " 10:00:30"))
+        program.Feed.Publish("\RealTime\HKFE\HSIF7", ProgramFixture.Fields("P11", "25100", "P17", "100", "P201", day & " 10:00:00"))
+        program.Feed.Publish("\RealTime\HKFE\HSIF7", ProgramFixture.Fields("P11", "25110", "P17", "130", "P201", day & " 10:00:30"))
         Dim trades As String = IO.Path.Combine(Environment.CurrentDirectory, "charting", "trades.txt")
         IO.File.Delete(trades)
         ProgramFixture.Connect("DEMO", "demo1234")
-        ProgramFixture.WaitFor(Function() HBOn)
         ProgramFixture.AddSymbol("HSIF7")
         Dim today As String = Now.ToString("yyyy-MM-dd")
         Assert.Equal({"HSIF7 25100000 1000 0 0 " & today & " 09:59:00", "HSIF7 25110000 1000 30 0 " & today & " 09:59:30"}, IO.File.ReadAllLines(trades))
@@ -56,17 +46,16 @@ Public Class PriceTests
     <Fact>
     Public Sub OpeningMinuteTradesWaitForTheNextTrade()
         ProgramFixture.Connect("DEMO", "demo1234")
-        ProgramFixture.WaitFor(Function() HBOn)
         ProgramFixture.AddSymbol("MHIZ6")
         Dim trades As String = IO.Path.Combine(Environment.CurrentDirectory, "charting", "trades.txt")
         IO.File.Delete(trades)
         Dim day As String = Now.ToString("d/M/yyyy", Globalization.CultureInfo.InvariantCulture)
         For Each tick As String() In {New String() {"25000", "09:15:05", "100"}, New String() {"25010", "09:15:10", "110"}, New String() {"25020", "09:15:20", "130"}}
-            program.Feed.Publish("\RealTime\HKFE\MHIZ6", Fields("P11", tick(0), "P201", day & " " & tick(1), "P17", tick(2)))
+            program.Feed.Publish("\RealTime\HKFE\MHIZ6", ProgramFixture.Fields("P11", tick(0), "P201", day & " " & tick(1), "P17", tick(2)))
         Next
         ProgramFixture.WaitFor(Function() colAOBuffer.Count = 1)
         Assert.False(IO.File.Exists(trades))
-        program.Feed.Publish("\RealTime\HKFE\MHIZ6", Fields("P11", "25030", "P201", day & " 10:00:00", "P17", "150"))
+        program.Feed.Publish("\RealTime\HKFE\MHIZ6", ProgramFixture.Fields("P11", "25030", "P201", day & " 10:00:00", "P17", "150"))
         ProgramFixture.WaitFor(Function() IO.File.Exists(trades) AndAlso IO.File.ReadAllLines(trades).Length = 2)
         Dim today As String = Now.ToString("yyyy-MM-dd")
         Assert.Equal({"MHIZ6 25020000 1000 10 0 " & today & " 09:14:59", "MHIZ6 25030000 1000 20 0 " & today & " 09:59:00"}, IO.File.ReadAllLines(trades))

@@ -1,3 +1,4 @@
+Imports System.Collections.Generic
 Imports System.Collections.Specialized
 Imports System.Configuration
 Imports System.Reflection
@@ -95,6 +96,8 @@ Public Class ProgramFixture
                  fJALTALIXLogin.cmdLogin.PerformClick()
                  Return True
              End Function)
+        ' Connect's handler ends by starting the heartbeat.
+        WaitFor(Function() HBOn)
     End Sub
 
     ''' <summary>Server > Disconnect, answering its question and its notice.</summary>
@@ -114,11 +117,24 @@ Public Class ProgramFixture
                  fAddSymbol.cmdConfirm.PerformClick()
                  Return True
              End Function)
-        ' The history load ends with frmHisFin on the load's thread; it is closed as its OK does.
+        CloseHisFin()
+    End Sub
+
+    ''' <summary>The history load ends with frmHisFin on the load's thread; it is closed as its OK does.</summary>
+    Public Shared Sub CloseHisFin()
         WaitFor(Function() fHisFin IsNot Nothing AndAlso fHisFin.IsHandleCreated)
         fHisFin.BeginInvoke(New Action(AddressOf fHisFin.Close))
         WaitFor(Function() fHisFin Is Nothing)
     End Sub
+
+    ''' <summary>One feed record from field id, value pairs.</summary>
+    Public Shared Function Fields(ParamArray pairs As String()) As List(Of KeyValuePair(Of String, String))
+        Dim list As New List(Of KeyValuePair(Of String, String))
+        For i As Integer = 0 To pairs.Length - 1 Step 2
+            list.Add(New KeyValuePair(Of String, String)(pairs(i), pairs(i + 1)))
+        Next
+        Return list
+    End Function
 
     ''' <summary>Runs f on the program's UI thread and returns its value.</summary>
     Public Shared Function OnUi(Of T)(f As Func(Of T)) As T

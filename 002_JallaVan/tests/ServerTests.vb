@@ -16,7 +16,6 @@ Public Class ServerTests
     <Fact>
     Public Sub DisconnectEndsTheSessionAndConnectWorksAgain()
         ProgramFixture.Connect("DEMO", "demo1234")
-        ProgramFixture.WaitFor(Function() HBOn)
         ProgramFixture.AddSymbol("HSIZ6")
         ProgramFixture.WaitFor(Function() ProgramFixture.OnUi(Function() fAntenna.btnStatusP.BackColor = Color.PaleGreen))
         Assert.Equal("HSIZ6", ProgramFixture.OnUi(Function() fAntenna.fgV.GetData(1, 0)))
@@ -28,7 +27,6 @@ Public Class ServerTests
         Assert.True(ProgramFixture.OnUi(Function() fAntenna.menuCon.Enabled))
 
         ProgramFixture.Connect("DEMO", "demo1234")
-        ProgramFixture.WaitFor(Function() HBOn)
         ProgramFixture.Disconnect()
     End Sub
 

@@ -11,20 +11,15 @@ Public Class SymbolTests
         Me.program = program
     End Sub
 
-    Private Shared Function Field(id As String, value As String) As List(Of KeyValuePair(Of String, String))
-        Return New List(Of KeyValuePair(Of String, String)) From {New KeyValuePair(Of String, String)(id, value)}
-    End Function
-
     ''' <summary>Remove symbol drops the row and unsubscribes the topic it was subscribed on (for a
     ''' 6xxxxx stock, the CCSEHK feed's), so the feed stops sending it.</summary>
     <Fact>
     Public Sub RemoveSymbolStopsItsFeed()
         ProgramFixture.Connect("DEMO", "demo1234")
-        ProgramFixture.WaitFor(Function() HBOn)
         ProgramFixture.AddSymbol("600000")
         Dim received As New ConcurrentQueue(Of String)
         AddHandler sPmpMgr.OnMsgReceived, Sub(c, topic, fid, value) received.Enqueue(fid)
-        program.Feed.Publish(CCSEHK_FEED & "600000", Field("P5", "8.5"))
+        program.Feed.Publish(CCSEHK_FEED & "600000", ProgramFixture.Fields("P5", "8.5"))
         ProgramFixture.WaitFor(Function() received.Contains("P5"))
 
         ProgramFixture.OnUi(Function()
@@ -36,7 +31,7 @@ Public Class SymbolTests
         Threading.Thread.Sleep(500)
         received = New ConcurrentQueue(Of String)
         AddHandler sPmpMgr.OnMsgReceived, Sub(c, topic, fid, value) received.Enqueue(fid)
-        program.Feed.Publish(CCSEHK_FEED & "600000", Field("P5", "8.6"))
+        program.Feed.Publish(CCSEHK_FEED & "600000", ProgramFixture.Fields("P5", "8.6"))
         Threading.Thread.Sleep(1000)
         Assert.Empty(received)
         ProgramFixture.Disconnect()
@@ -47,7 +42,6 @@ Public Class SymbolTests
     <Fact>
     Public Sub SavedSetLoadsBack()
         ProgramFixture.Connect("DEMO", "demo1234")
-        ProgramFixture.WaitFor(Function() HBOn)
         ProgramFixture.AddSymbol("MHIZ6")
         ProgramFixture.Click(fAntenna.menuSSym1)
         ProgramFixture.Answer("OK")
@@ -60,9 +54,7 @@ Public Class SymbolTests
         Assert.Equal(1, ProgramFixture.OnUi(Function() fAntenna.fgV.Rows.Count))
 
         ProgramFixture.Click(fAntenna.menuLSym1)
-        ProgramFixture.WaitFor(Function() fHisFin IsNot Nothing AndAlso fHisFin.IsHandleCreated)
-        fHisFin.BeginInvoke(New Action(AddressOf fHisFin.Close))
-        ProgramFixture.WaitFor(Function() fHisFin Is Nothing)
+        ProgramFixture.CloseHisFin()
         Assert.Equal("MHIZ6", ProgramFixture.OnUi(Function() fAntenna.fgV.GetData(1, 0)))
         ProgramFixture.Disconnect()
     End Sub

@@ -1,3 +1,4 @@
+Imports System.Linq
 Imports System.Reflection
 
 <Collection("program")>
@@ -38,5 +39,64 @@ Public Class LoginTests
                                                  End Function)
         Assert.Equal(New Date(2026, 12, 24), walked)
         ProgramFixture.Disconnect()
+    End Sub
+
+    ''' <summary>Server > Connect with a wrong password and with an unknown login shows the
+    ''' refusal's message and leaves the form usable; the right password then connects.</summary>
+    <Fact>
+    Public Sub RefusedLoginShowsItsMessageAndTheFormStaysUsable()
+        ProgramFixture.Click(fAntenna.menuCon)
+        ProgramFixture.WaitFor(Function() ProgramFixture.OnUi(Function() fJALTALIXLogin.Visible))
+        For Each refusal As String() In {New String() {"DEMO", "wrong", LangStr(58)}, New String() {"NOBODY", "demo1234", LangStr(55)}}
+            Login(refusal(0), refusal(1))
+            Assert.Equal(refusal(2), ProgramFixture.Answer("OK"))
+            Assert.False(JALTALIXLogOn)
+            Assert.True(ProgramFixture.OnUi(Function() fJALTALIXLogin.Visible AndAlso fJALTALIXLogin.txtPwd.Enabled AndAlso fJALTALIXLogin.cmdLogin.Enabled))
+        Next
+        Login("DEMO", "demo1234")
+        ProgramFixture.WaitFor(Function() HBOn)
+        ProgramFixture.Disconnect()
+    End Sub
+
+    ''' <summary>Change Password refuses a mismatch itself, shows the server's W message for a
+    ''' wrong old password, and changes it with the right one; the next login needs the new one.</summary>
+    <Fact>
+    Public Sub ChangePasswordChangesTheNextLogin()
+        Try
+            ProgramFixture.Click(fAntenna.menuChgPwd)
+            ProgramFixture.WaitFor(Function() ProgramFixture.OnUi(Function() fChangePwd.Visible))
+            For Each attempt As String() In {New String() {"demo1234", "newpass1", "newpass2", LangStr(51)}, New String() {"wrong", "newpass1", "newpass1", LangStr(58)}, New String() {"demo1234", "newpass1", "newpass1", LangStr(61)}}
+                ProgramFixture.OnUi(Function()
+                                        fChangePwd.txtAcct.Text = "DEMO"
+                                        fChangePwd.txtPwd.Text = attempt(0)
+                                        fChangePwd.txtNPwd.Text = attempt(1)
+                                        fChangePwd.txtCPwd.Text = attempt(2)
+                                        Return True
+                                    End Function)
+                ProgramFixture.Click(fChangePwd.cmdConfirm)
+                Assert.Equal(attempt(3), ProgramFixture.Answer("OK"))
+            Next
+            ProgramFixture.WaitFor(Function() Not ProgramFixture.OnUi(Function() fChangePwd.Visible))
+
+            ProgramFixture.Click(fAntenna.menuCon)
+            ProgramFixture.WaitFor(Function() ProgramFixture.OnUi(Function() fJALTALIXLogin.Visible))
+            Login("DEMO", "demo1234")
+            Assert.Equal(LangStr(58), ProgramFixture.Answer("OK"))
+            Login("DEMO", "newpass1")
+            ProgramFixture.WaitFor(Function() HBOn)
+            ProgramFixture.Disconnect()
+        Finally
+            program.Data.Records("user").First(Function(u) u(0) = "DEMO")(1) = "demo1234"
+        End Try
+    End Sub
+
+    ''' <summary>Fills the login form and presses Login without waiting, as its message may follow.</summary>
+    Private Shared Sub Login(user As String, password As String)
+        ProgramFixture.OnUi(Function()
+                                fJALTALIXLogin.txtAcct.Text = user
+                                fJALTALIXLogin.txtPwd.Text = password
+                                Return True
+                            End Function)
+        ProgramFixture.Click(fJALTALIXLogin.cmdLogin)
     End Sub
 End Class

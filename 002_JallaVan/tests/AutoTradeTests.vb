@@ -1,6 +1,7 @@
 Imports System.Collections.Generic
 Imports System.Drawing
 Imports System.IO
+Imports System.Linq
 Imports System.Reflection
 Imports System.Windows.Forms
 
@@ -15,14 +16,97 @@ Public Class AutoTradeTests
     ''' <summary>Connect FATS (O turns green), turn trading on for a symbol, and an Enter Long
     ''' alert raised on the charting stand-in by a process named like the charting program is
     ''' closed and, after OK on the countdown ticket, becomes a buy at A1 + BAdj on the trading
-    ''' stand-in; the order comes back on the order feed as outstanding, and Disconnect FATS
-    ''' withdraws it.</summary>
+    ''' stand-in; the order comes back on the order feed as outstanding, Recover Orders rebuilds
+    ''' it from the trading service, and Disconnect FATS withdraws it.</summary>
     <Fact>
     Public Sub AlertBecomesAnOrderAndDisconnectFatsWithdrawsIt()
-        ProgramFixture.Connect("DEMO", "demo1234")
-        ProgramFixture.AddSymbol("HSIZ6")
-        program.Feed.Publish("\RealTime\HKFE\HSIZ6", ProgramFixture.Fields("P400", "25000", "P410", "25010"))
+        ConnectWithTradingOn("HSIZ6")
+        Dim order As String() = OrderFromAlert("HSIZ6")
+        Assert.Equal({"ACC001", "HSIZ6", "1", "25020", "1", "OS"}, {order(0), order(3), order(5), order(6), order(7), order(10)})
+        ProgramFixture.WaitFor(Function() cOrder.outstandingCollection.Count = 1)
 
+        ProgramFixture.Click(fAntenna.menuRecoverOrders)
+        Assert.Equal(LangStr(184), ProgramFixture.Answer("OK"))
+        Assert.Equal(CLng(order(1)), cOrder.outstandingCollection.Cast(Of cOrder).Single().orderNo)
+
+        ProgramFixture.Click(fAntenna.menuDisconFATS)
+        ProgramFixture.Answer("OK")
+        ProgramFixture.WaitFor(Function() order(10) = "WD")
+        Assert.False(getTrade("HSIZ6").isTrading)
+        ProgramFixture.Disconnect()
+    End Sub
+
+    ''' <summary>When the trading service stops calling the account tradable, the account check
+    ''' notices it and the alert watcher withdraws the auto-trade orders and turns trading off.</summary>
+    <Fact>
+    Public Sub UntradableAccountWithdrawsTheOrdersAndStopsTrading()
+        ConnectWithTradingOn("HSIZ6")
+        Dim order As String() = OrderFromAlert("HSIZ6")
+        Dim account As String() = program.Data.Records("account").First(Function(a) a(0) = "ACC001")
+        account(4) = "F"
+        Try
+            ProgramFixture.WaitFor(Function() order(10) = "WD")
+            Assert.False(AcctIsTradable)
+            Assert.False(getTrade("HSIZ6").isTrading)
+        Finally
+            account(4) = "T"
+        End Try
+        ProgramFixture.Disconnect()
+    End Sub
+
+    ''' <summary>Double-clicking a symbol's row opens its trading settings: an empty position limit
+    ''' is refused with the message and the form stays, Reset reloads the kept limit, and Confirm
+    ''' keeps a new countdown for the symbol and for LastTrade.txt.</summary>
+    <Fact>
+    Public Sub TradingSettingsRefuseInvalidInputAndConfirmKeepsThem()
+        ProgramFixture.Connect("DEMO", "demo1234")
+        ProgramFixture.AddSymbol("HSIF7")
+        ConnectFats()
+        fAntenna.BeginInvoke(New Action(Sub()
+                                            fAntenna.fgV.Select(1, 0)
+                                            GetType(Control).GetMethod("OnDoubleClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(fAntenna.fgV, {EventArgs.Empty})
+                                        End Sub))
+        ProgramFixture.WaitFor(Function() ProgramFixture.OnUi(Function() fTradingSetting IsNot Nothing AndAlso fTradingSetting.Visible))
+        Dim limit As String = ProgramFixture.OnUi(Function() fTradingSetting.txtPLimit.Text)
+        ProgramFixture.OnUi(Function()
+                                fTradingSetting.txtPLimit.Text = ""
+                                Return True
+                            End Function)
+        ProgramFixture.Click(fTradingSetting.cmdConfirm)
+        Assert.Equal(LangStr(182), ProgramFixture.Answer("OK"))
+        Assert.True(ProgramFixture.OnUi(Function() fTradingSetting.Visible))
+        ProgramFixture.OnUi(Function()
+                                fTradingSetting.cmdReset.PerformClick()
+                                Return True
+                            End Function)
+        Assert.Equal(limit, ProgramFixture.OnUi(Function() fTradingSetting.txtPLimit.Text))
+
+        ProgramFixture.OnUi(Function()
+                                fTradingSetting.txtCCTTime.Text = "7"
+                                Return True
+                            End Function)
+        ProgramFixture.Click(fTradingSetting.cmdConfirm)
+        ProgramFixture.WaitFor(Function() ProgramFixture.OnUi(Function() Not fTradingSetting.Visible))
+        Assert.Equal(7, getTrade("HSIF7").Countdown)
+        Assert.Equal(7, CType(LastTradeColl("HSIF7"), cTradingStatus).Countdown)
+        ProgramFixture.Disconnect()
+    End Sub
+
+    ''' <summary>Connect with the symbol's prices (A1 25010), Connect FATS, and trading on for its row.</summary>
+    Private Sub ConnectWithTradingOn(symbol As String)
+        ProgramFixture.Connect("DEMO", "demo1234")
+        ProgramFixture.AddSymbol(symbol)
+        program.Feed.Publish("\RealTime\HKFE\" & symbol, ProgramFixture.Fields("P400", "25000", "P410", "25010"))
+        ConnectFats()
+        fAntenna.BeginInvoke(New Action(Sub()
+                                            fAntenna.fgV.Select(1, 4)
+                                            GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(fAntenna.fgV, {EventArgs.Empty})
+                                        End Sub))
+        ProgramFixture.Answer("Yes")
+        ProgramFixture.WaitFor(Function() getTrade(symbol).isTrading)
+    End Sub
+
+    Private Shared Sub ConnectFats()
         ProgramFixture.Click(fAntenna.menuConFATS)
         ProgramFixture.WaitFor(Function() ProgramFixture.OnUi(Function() fFATSLogin.Visible))
         ProgramFixture.OnUi(Function()
@@ -34,35 +118,25 @@ Public Class AutoTradeTests
                             End Function)
         ProgramFixture.WaitFor(Function() FATSLogOn AndAlso AcctIsTradable)
         ProgramFixture.WaitFor(Function() ProgramFixture.OnUi(Function() fAntenna.btnStatusO.BackColor = Color.PaleGreen))
+    End Sub
 
-        fAntenna.BeginInvoke(New Action(Sub()
-                                            fAntenna.fgV.Select(1, 4)
-                                            GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(fAntenna.fgV, {EventArgs.Empty})
-                                        End Sub))
-        ProgramFixture.Answer("Yes")
-        ProgramFixture.WaitFor(Function() getTrade("HSIZ6").isTrading)
-
+    ''' <summary>An Enter Long alert window for the symbol, shown by a process named like the
+    ''' charting program, answered OK on the countdown ticket; returns the order it placed.</summary>
+    Private Function OrderFromAlert(symbol As String) As String()
+        Dim placed As Integer = program.Data.Orders.Count
         Dim charting As String = Path.Combine(Path.GetTempPath(), "MSWIN")
         File.Copy("/bin/sleep", charting, True)
         Dim shower As Process = Process.Start(charting, "60")
         Try
-            Dim alert As String = Path.Combine(Environment.CurrentDirectory, "charting", "windows", "HSIZ6 Enter Long Alert")
+            Dim alert As String = Path.Combine(Environment.CurrentDirectory, "charting", "windows", symbol & " Enter Long Alert")
             File.WriteAllText(alert, CStr(shower.Id))
             ProgramFixture.WaitFor(Function() fCCT IsNot Nothing AndAlso fCCT.IsHandleCreated)
             Assert.False(File.Exists(alert))
             fCCT.BeginInvoke(New Action(AddressOf fCCT.cmdOK.PerformClick))
-            ProgramFixture.WaitFor(Function() program.Data.Orders.Count = 1)
+            ProgramFixture.WaitFor(Function() program.Data.Orders.Count = placed + 1)
         Finally
             shower.Kill()
         End Try
-        Dim order As String() = program.Data.Orders(0)
-        Assert.Equal({"ACC001", "HSIZ6", "1", "25020", "1", "OS"}, {order(0), order(3), order(5), order(6), order(7), order(10)})
-        ProgramFixture.WaitFor(Function() cOrder.outstandingCollection.Count = 1)
-
-        ProgramFixture.Click(fAntenna.menuDisconFATS)
-        ProgramFixture.Answer("OK")
-        ProgramFixture.WaitFor(Function() order(10) = "WD")
-        Assert.False(getTrade("HSIZ6").isTrading)
-        ProgramFixture.Disconnect()
-    End Sub
+        Return program.Data.Orders(placed)
+    End Function
 End Class

@@ -65,7 +65,7 @@ Public Class LoginTests
         Try
             ProgramFixture.Click(fAntenna.menuChgPwd)
             ProgramFixture.WaitFor(Function() ProgramFixture.OnUi(Function() fChangePwd.Visible))
-            For Each attempt As String() In {New String() {"demo1234", "newpass1", "newpass2", LangStr(51)}, New String() {"wrong", "newpass1", "newpass1", LangStr(58)}, New String() {"demo1234", "newpass1", "newpass1", LangStr(61)}}
+            For Each attempt As String() In {New String() {"demo1234", "newpass1", "newpass2", LangStr(51)}, New String() {"demo1234", "abc", "abc", LangStr(52)}, New String() {"wrong", "newpass1", "newpass1", LangStr(58)}, New String() {"demo1234", "newpass1", "newpass1", LangStr(61)}}
                 ProgramFixture.OnUi(Function()
                                         fChangePwd.txtAcct.Text = "DEMO"
                                         fChangePwd.txtPwd.Text = attempt(0)

@@ -100,10 +100,13 @@ Public Class ProgramFixture
         WaitFor(Function() HBOn)
     End Sub
 
-    ''' <summary>Server > Disconnect, answering its question and its notice.</summary>
+    ''' <summary>Server > Disconnect, answering its question and its notices (Disconnect FATS's
+    ''' first when FATS is on).</summary>
     Public Shared Sub Disconnect()
+        Dim fats As Boolean = FATSLogOn
         Click(fAntenna.menuDiscon)
         Answer("Yes")
+        If fats Then Answer("OK")
         Answer("OK")
     End Sub
 

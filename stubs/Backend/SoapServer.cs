@@ -201,7 +201,7 @@ namespace Backend
                     trader = data.Records("trader").FirstOrDefault(t => t[0] == Arg("UserID").ToUpperInvariant());
                     if (trader == null) return "";
                     return string.Join("~:~", data.Records("account").Where(a => trader[2].Split(',').Contains(a[0]))
-                        .Select(a => a[0] + a[2] + (data.Orders.Any(o => o[0] == a[0]) ? "T" : "F") + "~:~" + a[1] + "~:~" + a[3]));
+                        .Select(a => a[0] + a[2] + a[4] + "~:~" + a[1] + "~:~" + a[3]));
                 case "MetaStock_Profile":
                     string[] account = data.Records("account").FirstOrDefault(a => a[0] == Arg("Accode").ToUpperInvariant());
                     return account == null ? "" : account[0] + "~:~" + account[4] + "~:~" + account[5];

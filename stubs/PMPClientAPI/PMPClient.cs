@@ -34,7 +34,13 @@ namespace PMPClientAPILib
 
         public ErrorCode Open()
         {
-            if (socket != null) return new Error(pmpErrorCode.ALOPEN);
+            // Opening an open client drops the old connection and answers ALOPEN, so that the
+            // caller's retry opens a new one (the program's second order-feed login does this).
+            if (socket != null)
+            {
+                Close();
+                return new Error(pmpErrorCode.ALOPEN);
+            }
             try
             {
                 Uri address = new Uri(OpenParam.ServerAddress);

@@ -73,7 +73,8 @@ int SendTrade(const char *ticker, int trade, int openPrice, int highPrice, int l
     return 1;
 }
 
-/* A window's handle is its place in the list of titles asked for, plus one. */
+/* A window's handle is its place in the list of titles asked for, plus one; a closed window's
+ * handle is not given again, so a new window of the same title gets a new one. */
 int FindWindowA(const char *className, const char *windowName)
 {
     char path[512];
@@ -110,6 +111,7 @@ int SendMessageA(int hwnd, int msg, int wParam, int lParam)
     if (hwnd < 1 || hwnd > window_count || msg != WM_CLOSE) return 0;
     window_path(path, sizeof path, titles[hwnd - 1]);
     remove(path);
+    titles[hwnd - 1][0] = '\0';
     return 0;
 }
 

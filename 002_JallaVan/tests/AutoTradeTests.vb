@@ -92,6 +92,41 @@ Public Class AutoTradeTests
         ProgramFixture.Disconnect()
     End Sub
 
+    ''' <summary>An alert past the symbol's outstanding limit (out bid + BQ above maxOutBid) is
+    ''' closed and places nothing.</summary>
+    <Fact>
+    Public Sub AlertPastTheOutstandingLimitPlacesNothing()
+        ConnectWithTradingOn("HSIZ6")
+        getTrade("HSIZ6").maxOutBid = 0
+        Dim placed As Integer = program.Data.Orders.Count
+        Dim shower As Process = RaiseAlert("HSIZ6")
+        Threading.Thread.Sleep(1000)
+        shower.Kill()
+        Assert.Null(fCCT)
+        Assert.Equal(placed, program.Data.Orders.Count)
+        ProgramFixture.Disconnect()
+    End Sub
+
+    ''' <summary>Connect FATS refuses an empty login and a wrong password with their messages and
+    ''' stays open for another try.</summary>
+    <Fact>
+    Public Sub RefusedFatsLoginShowsItsMessage()
+        ProgramFixture.Connect("DEMO", "demo1234")
+        ProgramFixture.Click(fAntenna.menuConFATS)
+        ProgramFixture.WaitFor(Function() ProgramFixture.OnUi(Function() fFATSLogin.Visible))
+        For Each refusal As String() In {New String() {"", "fats1234", LangStr(165)}, New String() {"FATS01", "wrong", LangStr(176)}}
+            FatsLogin(refusal(0), refusal(1))
+            Assert.Equal(refusal(2), ProgramFixture.Answer("OK"))
+            Assert.False(FATSLogOn)
+            Assert.True(ProgramFixture.OnUi(Function() fFATSLogin.Visible))
+        Next
+        ProgramFixture.OnUi(Function()
+                                fFATSLogin.Close()
+                                Return True
+                            End Function)
+        ProgramFixture.Disconnect()
+    End Sub
+
     ''' <summary>Connect with the symbol's prices (A1 25010), Connect FATS, and trading on for its row.</summary>
     Private Sub ConnectWithTradingOn(symbol As String)
         ProgramFixture.Connect("DEMO", "demo1234")
@@ -109,34 +144,47 @@ Public Class AutoTradeTests
     Private Shared Sub ConnectFats()
         ProgramFixture.Click(fAntenna.menuConFATS)
         ProgramFixture.WaitFor(Function() ProgramFixture.OnUi(Function() fFATSLogin.Visible))
-        ProgramFixture.OnUi(Function()
-                                fFATSLogin.txtFATSAcct.Text = "FATS01"
-                                fFATSLogin.txtFATSPwd.Text = "fats1234"
-                                fFATSLogin.txtAcct.Text = "ACC001"
-                                fFATSLogin.cmdLogin.PerformClick()
-                                Return True
-                            End Function)
+        FatsLogin("FATS01", "fats1234")
         ProgramFixture.WaitFor(Function() FATSLogOn AndAlso AcctIsTradable)
         ProgramFixture.WaitFor(Function() ProgramFixture.OnUi(Function() fAntenna.btnStatusO.BackColor = Color.PaleGreen))
+    End Sub
+
+    ''' <summary>Fills the FATS login for account ACC001 and presses Login without waiting, as its
+    ''' message may follow.</summary>
+    Private Shared Sub FatsLogin(user As String, password As String)
+        ProgramFixture.OnUi(Function()
+                                fFATSLogin.txtFATSAcct.Text = user
+                                fFATSLogin.txtFATSPwd.Text = password
+                                fFATSLogin.txtAcct.Text = "ACC001"
+                                Return True
+                            End Function)
+        ProgramFixture.Click(fFATSLogin.cmdLogin)
     End Sub
 
     ''' <summary>An Enter Long alert window for the symbol, shown by a process named like the
     ''' charting program, answered OK on the countdown ticket; returns the order it placed.</summary>
     Private Function OrderFromAlert(symbol As String) As String()
         Dim placed As Integer = program.Data.Orders.Count
-        Dim charting As String = Path.Combine(Path.GetTempPath(), "MSWIN")
-        File.Copy("/bin/sleep", charting, True)
-        Dim shower As Process = Process.Start(charting, "60")
+        Dim shower As Process = RaiseAlert(symbol)
         Try
-            Dim alert As String = Path.Combine(Environment.CurrentDirectory, "charting", "windows", symbol & " Enter Long Alert")
-            File.WriteAllText(alert, CStr(shower.Id))
             ProgramFixture.WaitFor(Function() fCCT IsNot Nothing AndAlso fCCT.IsHandleCreated)
-            Assert.False(File.Exists(alert))
             fCCT.BeginInvoke(New Action(AddressOf fCCT.cmdOK.PerformClick))
             ProgramFixture.WaitFor(Function() program.Data.Orders.Count = placed + 1)
         Finally
             shower.Kill()
         End Try
         Return program.Data.Orders(placed)
+    End Function
+
+    ''' <summary>Shows an Enter Long alert window for the symbol from a process named like the
+    ''' charting program, until the alert watcher closes it.</summary>
+    Private Shared Function RaiseAlert(symbol As String) As Process
+        Dim charting As String = Path.Combine(Path.GetTempPath(), "MSWIN")
+        File.Copy("/bin/sleep", charting, True)
+        Dim shower As Process = Process.Start(charting, "60")
+        Dim alert As String = Path.Combine(Environment.CurrentDirectory, "charting", "windows", symbol & " Enter Long Alert")
+        File.WriteAllText(alert, CStr(shower.Id))
+        ProgramFixture.WaitFor(Function() Not File.Exists(alert))
+        Return shower
     End Function
 End Class

@@ -265,6 +265,7 @@ Partial Public Class frmAntenna
             Thread_GetPopUp.Start()
             ' Column 4 is the trading switch column. It is shown only while logged on.
             fgV.Cols(4).Visible = True
+            RefreshEnvironment()
             '---------Show Notice-------------
             Dim tmp1 As New frmAutoTradeNotice
             tmp1.Show()

@@ -97,13 +97,16 @@ Public Class AutoTradeTests
     <Fact>
     Public Sub AlertPastTheOutstandingLimitPlacesNothing()
         ConnectWithTradingOn("HSIZ6")
-        getTrade("HSIZ6").maxOutBid = 0
+        Dim ts As cTradingStatus = getTrade("HSIZ6"), limit As Integer = ts.maxOutBid
+        ts.maxOutBid = 0
         Dim placed As Integer = program.Data.Orders.Count
         Dim shower As Process = RaiseAlert("HSIZ6")
         Threading.Thread.Sleep(1000)
         shower.Kill()
         Assert.Null(fCCT)
         Assert.Equal(placed, program.Data.Orders.Count)
+        ' Disconnect keeps the symbol's settings for the next tests.
+        ts.maxOutBid = limit
         ProgramFixture.Disconnect()
     End Sub
 
@@ -147,6 +150,12 @@ Public Class AutoTradeTests
         FatsLogin("FATS01", "fats1234")
         ProgramFixture.WaitFor(Function() FATSLogOn AndAlso AcctIsTradable)
         ProgramFixture.WaitFor(Function() ProgramFixture.OnUi(Function() fAntenna.btnStatusO.BackColor = Color.PaleGreen))
+        ' The notice that follows the login is closed, as a user does.
+        ProgramFixture.WaitFor(Function() ProgramFixture.OnUi(Function() Application.OpenForms.OfType(Of frmAutoTradeNotice).Any()))
+        ProgramFixture.OnUi(Function()
+                                Application.OpenForms.OfType(Of frmAutoTradeNotice).First().cmdOK.PerformClick()
+                                Return True
+                            End Function)
     End Sub
 
     ''' <summary>Fills the FATS login for account ACC001 and presses Login without waiting, as its

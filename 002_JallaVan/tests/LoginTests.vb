@@ -1,5 +1,6 @@
 Imports System.Linq
 Imports System.Reflection
+Imports System.Windows.Forms
 
 <Collection("program")>
 Public Class LoginTests
@@ -92,6 +93,8 @@ Public Class LoginTests
 
     ''' <summary>Fills the login form and presses Login without waiting, as its message may follow.</summary>
     Private Shared Sub Login(user As String, password As String)
+        ' A refusal's handler empties the fields after its message; the cursor tells it has ended.
+        ProgramFixture.WaitFor(Function() ProgramFixture.OnUi(Function() fJALTALIXLogin.Cursor Is Cursors.Default))
         ProgramFixture.OnUi(Function()
                                 fJALTALIXLogin.txtAcct.Text = user
                                 fJALTALIXLogin.txtPwd.Text = password

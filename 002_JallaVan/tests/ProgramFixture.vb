@@ -25,9 +25,10 @@ Public Class ProgramFixture
         GetType(NameObjectCollectionBase).GetProperty("IsReadOnly", BindingFlags.NonPublic Or BindingFlags.Instance).SetValue(settings, False)
         settings("ServerAddress") = Data.Address
         Soap = New Backend.SoapServer(Data, Feed)
-        ' Each run starts with the default display and no symbol's history loaded before.
-        IO.File.Delete(IO.Path.Combine(Application.StartupPath, "Display.cfg"))
-        IO.File.Delete(IO.Path.Combine(Application.StartupPath, "LastData.txt"))
+        ' Each run starts with the default display and trading settings, and no symbol's history loaded before.
+        For Each saved As String In {"Display.cfg", "LastData.txt", "LastTrade.txt"}
+            IO.File.Delete(IO.Path.Combine(Application.StartupPath, saved))
+        Next
         Start()
     End Sub
 
@@ -43,8 +44,10 @@ Public Class ProgramFixture
         WaitFor(Function() fAntenna IsNot Nothing AndAlso fAntenna.IsHandleCreated AndAlso OnUi(Function() fAntenna.Text.Contains(" -v")))
     End Sub
 
-    ''' <summary>Queues a click on the UI thread without waiting, for what opens a dialog.</summary>
+    ''' <summary>Queues a click on the UI thread without waiting, for what opens a dialog; a user
+    ''' can click only an enabled item.</summary>
     Public Shared Sub Click(item As MenuItem)
+        Assert.True(item.Enabled, item.Text & " is disabled")
         Using ExecutionContext.SuppressFlow()
             fAntenna.BeginInvoke(New Action(AddressOf item.PerformClick))
         End Using

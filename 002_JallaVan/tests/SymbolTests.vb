@@ -1,6 +1,7 @@
 Imports System.Collections.Concurrent
 Imports System.Collections.Generic
 Imports System.IO
+Imports System.Linq
 Imports System.Windows.Forms
 
 <Collection("program")>
@@ -56,6 +57,33 @@ Public Class SymbolTests
         ProgramFixture.Click(fAntenna.menuLSym1)
         ProgramFixture.CloseHisFin()
         Assert.Equal("MHIZ6", ProgramFixture.OnUi(Function() fAntenna.fgV.GetData(1, 0)))
+        ProgramFixture.Disconnect()
+    End Sub
+
+    ''' <summary>Reset symbol lists LastData.txt; resetting the selected symbol rewrites the file
+    ''' without it, and the rest is listed again when the form is opened a second time.</summary>
+    <Fact>
+    Public Sub ResetSymbolRewritesLastDataAndListsItEachTime()
+        ProgramFixture.Connect("DEMO", "demo1234")
+        Dim lastData As String = Path.Combine(Application.StartupPath, "LastData.txt")
+        Dim header As String = Format(Today, "dd-MMM-yyyy")
+        File.WriteAllLines(lastData, {header, """00005"",""2026-Dec-15 10:00:00""", """00700"",""2026-Dec-15 10:05:00"""})
+        For Each listed As String() In {New String() {"00005", "00700"}, New String() {"00700"}}
+            ProgramFixture.Click(fAntenna.menuRsrSym)
+            ' Its warning comes first while an earlier symbol's history is still loading.
+            ProgramFixture.WaitFor(Function()
+                                       ProgramFixture.AnswerIfShown("OK")
+                                       Return ProgramFixture.OnUi(Function() fResetSymbol.Visible)
+                                   End Function)
+            Assert.Equal(listed, ProgramFixture.OnUi(Function() Enumerable.Range(1, fResetSymbol.fgRstSymbol.Rows.Count - 1).Select(Function(r) CStr(fResetSymbol.fgRstSymbol(r, 0))).ToArray()))
+            ProgramFixture.OnUi(Function()
+                                    fResetSymbol.fgRstSymbol.Select(1, 0)
+                                    fResetSymbol.cmdRst.PerformClick()
+                                    fResetSymbol.Close()
+                                    Return True
+                                End Function)
+        Next
+        Assert.Equal({header}, File.ReadAllLines(lastData))
         ProgramFixture.Disconnect()
     End Sub
 End Class

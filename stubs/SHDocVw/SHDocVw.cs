@@ -8,6 +8,11 @@ namespace AxSHDocVw
 
     public class AxWebBrowser : Label, ISupportInitialize
     {
+        public AxWebBrowser()
+        {
+            UseMnemonic = false;
+        }
+
         public AxHost.State OcxState { get; set; }
         public bool Silent { get; set; }
         public string LocationURL { get; private set; }
@@ -32,7 +37,7 @@ namespace SHDocVw
     public class InternetExplorer
     {
         private readonly Form window = new Form { Text = "Internet Explorer" };
-        private readonly Label page = new Label { Dock = DockStyle.Fill };
+        private readonly Label page = new Label { Dock = DockStyle.Fill, UseMnemonic = false };
 
         public InternetExplorer()
         {

@@ -86,4 +86,39 @@ Public Class SymbolTests
         Assert.Equal({header}, File.ReadAllLines(lastData))
         ProgramFixture.Disconnect()
     End Sub
+
+    ''' <summary>Add symbol refuses a symbol it doesn't know with its message and stays open; at
+    ''' the user's symbol limit (GetMaxSymbol) Add symbol is refused. The limit counts every symbol
+    ''' loaded in the session, so it is set to one more than those.</summary>
+    <Fact>
+    Public Sub AddSymbolRefusesUnknownSymbolsAndPastTheLimit()
+        Dim user As String() = program.Data.Records("user").First(Function(u) u(0) = "DEMO")
+        Dim limit As String = CStr(mRcdCollAll.Count + 1)
+        user(3) = limit
+        Try
+            ProgramFixture.Connect("DEMO", "demo1234")
+            ProgramFixture.Click(fAntenna.menuAddSym)
+            ProgramFixture.WaitFor(Function() ProgramFixture.OnUi(Function() fAddSymbol.Visible))
+            ProgramFixture.OnUi(Function()
+                                    fAddSymbol.txtSymbol.Text = "NOSUCH"
+                                    Return True
+                                End Function)
+            ProgramFixture.Click(fAddSymbol.cmdConfirm)
+            Assert.Equal(LangStr(66), ProgramFixture.Answer("OK"))
+            Assert.True(ProgramFixture.OnUi(Function() fAddSymbol.Visible))
+            ProgramFixture.OnUi(Function()
+                                    fAddSymbol.txtSymbol.Text = "00700"
+                                    fAddSymbol.cmdConfirm.PerformClick()
+                                    Return True
+                                End Function)
+            ProgramFixture.CloseHisFin()
+
+            ProgramFixture.Click(fAntenna.menuAddSym)
+            Assert.Equal(LangStr(10) & limit & " !", ProgramFixture.Answer("OK"))
+            Assert.Equal(2, ProgramFixture.OnUi(Function() fAntenna.fgV.Rows.Count))
+            ProgramFixture.Disconnect()
+        Finally
+            user(3) = "20"
+        End Try
+    End Sub
 End Class

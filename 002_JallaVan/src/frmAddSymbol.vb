@@ -10,7 +10,7 @@ Public Class frmAddSymbol
     Private Sub cmdSrh_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdSrh.Click
         Me.Cursor = Cursors.WaitCursor
 
-        With fSchSymbol
+        With modAntenna.fSchSymbol
             ' The grid is filled only on the first search. Row 0 is the header, so data rows start
             ' at rowc 1.
             If .fgSrhSymbol.Rows.Count <= 1 Then
@@ -38,7 +38,7 @@ Public Class frmAddSymbol
 
         Me.Cursor = Cursors.Default
 
-        fSchSymbol.ShowDialog()
+        modAntenna.fSchSymbol.ShowDialog()
 
         ' SSSrhObj holds the symbol chosen in the search dialog.
         txtSymbol.Text = SSSrhObj

@@ -1,5 +1,6 @@
 Imports System.Drawing
 Imports System.IO
+Imports System.Linq
 Imports System.Windows.Forms
 
 <Collection("program")>
@@ -62,5 +63,14 @@ Public Class ServerTests
                                 Return True
                             End Function)
         Assert.Equal("Exit", ProgramFixture.OnUi(Function() fAntenna.menuExit.Text))
+    End Sub
+
+    ''' <summary>Dow Jones News opens the news page for the logged-in user in the browser.</summary>
+    <Fact>
+    Public Sub NewsOpensTheUsersNewsPage()
+        ProgramFixture.Connect("DEMO", "demo1234")
+        ProgramFixture.Click(fAntenna.mnuDJNews)
+        ProgramFixture.WaitFor(Function() ProgramFixture.OnUi(Function() Application.OpenForms.Cast(Of Form).Any(Function(f) f.Visible AndAlso f.Text.EndsWith("AccChecking.asp?location=JALTALIX&did=DEMO - Internet Explorer"))))
+        ProgramFixture.Disconnect()
     End Sub
 End Class

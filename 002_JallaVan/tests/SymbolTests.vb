@@ -87,8 +87,8 @@ Public Class SymbolTests
         ProgramFixture.Disconnect()
     End Sub
 
-    ''' <summary>Add symbol refuses a symbol it doesn't know with its message and stays open; at
-    ''' the user's symbol limit (GetMaxSymbol) Add symbol is refused. The limit counts every symbol
+    ''' <summary>Add symbol refuses a symbol it doesn't know with its message and stays open, and
+    ''' adds one picked in the search list; at the user's symbol limit (GetMaxSymbol) Add symbol is refused. The limit counts every symbol
     ''' loaded in the session, so it is set to one more than those.</summary>
     <Fact>
     Public Sub AddSymbolRefusesUnknownSymbolsAndPastTheLimit()
@@ -106,11 +106,16 @@ Public Class SymbolTests
             ProgramFixture.Click(fAddSymbol.cmdConfirm)
             Assert.Equal(LangStr(66), ProgramFixture.Answer("OK"))
             Assert.True(ProgramFixture.OnUi(Function() fAddSymbol.Visible))
-            ProgramFixture.OnUi(Function()
-                                    fAddSymbol.txtSymbol.Text = "00700"
-                                    fAddSymbol.cmdConfirm.PerformClick()
-                                    Return True
-                                End Function)
+            ' A known one picked in the search list.
+            ProgramFixture.Click(fAddSymbol.cmdSrh)
+            ProgramFixture.WaitFor(Function() fSchSymbol.Visible)
+            ' Called on the list itself: over two modal dialogs, calls to the main window wait.
+            fSchSymbol.Invoke(New Action(Sub()
+                                             fSchSymbol.fgSrhSymbol.Select(fSchSymbol.fgSrhSymbol.FindRow("00700", 1, 1, True, True, False), 1)
+                                             fSchSymbol.cmdConfirm.PerformClick()
+                                         End Sub))
+            ProgramFixture.WaitFor(Function() ProgramFixture.OnUi(Function() fAddSymbol.txtSymbol.Text = "00700"))
+            ProgramFixture.Click(fAddSymbol.cmdConfirm)
             ProgramFixture.CloseHisFin()
 
             ProgramFixture.Click(fAntenna.menuAddSym)

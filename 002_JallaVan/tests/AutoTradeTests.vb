@@ -13,14 +13,25 @@ Public Class AutoTradeTests
         Me.program = program
     End Sub
 
-    ''' <summary>Connect FATS (O turns green), turn trading on for a symbol, and an Enter Long
-    ''' alert raised on the charting stand-in by a process named like the charting program is
-    ''' closed and, after OK on the countdown ticket, becomes a buy at A1 + BAdj on the trading
+    ''' <summary>Connect FATS (O turns green) and turn trading on for a symbol; an Enter Long alert
+    ''' raised on the charting stand-in by a process named like the charting program is closed.
+    ''' Past the symbol's outstanding limit (out bid + BQ above maxOutBid) it places nothing;
+    ''' within it, after OK on the countdown ticket, it becomes a buy at A1 + BAdj on the trading
     ''' stand-in; the order comes back on the order feed as outstanding, Recover Orders rebuilds
     ''' it from the trading service, and Disconnect FATS withdraws it.</summary>
     <Fact>
     Public Sub AlertBecomesAnOrderAndDisconnectFatsWithdrawsIt()
         ConnectWithTradingOn("HSIZ6")
+        Dim ts As cTradingStatus = getTrade("HSIZ6"), limit As Integer = ts.maxOutBid
+        ts.maxOutBid = 0
+        Dim placed As Integer = program.Data.Orders.Count, ticket As frmCCT = fCCT
+        Dim shower As Process = RaiseAlert("HSIZ6")
+        Threading.Thread.Sleep(1000)
+        shower.Kill()
+        Assert.Same(ticket, fCCT)
+        Assert.Equal(placed, program.Data.Orders.Count)
+        ts.maxOutBid = limit
+
         Dim order As String() = OrderFromAlert("HSIZ6")
         Assert.Equal({"ACC001", "HSIZ6", "1", "25020", "1", "OS"}, {order(0), order(3), order(5), order(6), order(7), order(10)})
         ProgramFixture.WaitFor(Function() cOrder.outstandingCollection.Count = 1)
@@ -92,24 +103,6 @@ Public Class AutoTradeTests
         ProgramFixture.Disconnect()
     End Sub
 
-    ''' <summary>An alert past the symbol's outstanding limit (out bid + BQ above maxOutBid) is
-    ''' closed and places nothing.</summary>
-    <Fact>
-    Public Sub AlertPastTheOutstandingLimitPlacesNothing()
-        ConnectWithTradingOn("HSIZ6")
-        Dim ts As cTradingStatus = getTrade("HSIZ6"), limit As Integer = ts.maxOutBid
-        ts.maxOutBid = 0
-        Dim placed As Integer = program.Data.Orders.Count
-        Dim shower As Process = RaiseAlert("HSIZ6")
-        Threading.Thread.Sleep(1000)
-        shower.Kill()
-        Assert.Null(fCCT)
-        Assert.Equal(placed, program.Data.Orders.Count)
-        ' Disconnect keeps the symbol's settings for the next tests.
-        ts.maxOutBid = limit
-        ProgramFixture.Disconnect()
-    End Sub
-
     ''' <summary>Connect FATS refuses an empty login and a wrong password with their messages and
     ''' stays open for another try.</summary>
     <Fact>
@@ -127,6 +120,7 @@ Public Class AutoTradeTests
                                 fFATSLogin.Close()
                                 Return True
                             End Function)
+        ProgramFixture.WaitFor(Function() ProgramFixture.OnUi(Function() Not fFATSLogin.Modal))
         ProgramFixture.Disconnect()
     End Sub
 
@@ -189,7 +183,7 @@ Public Class AutoTradeTests
     ''' charting program, until the alert watcher closes it.</summary>
     Private Shared Function RaiseAlert(symbol As String) As Process
         Dim charting As String = Path.Combine(Path.GetTempPath(), "MSWIN")
-        File.Copy("/bin/sleep", charting, True)
+        If Not File.Exists(charting) Then File.Copy("/bin/sleep", charting)
         Dim shower As Process = Process.Start(charting, "60")
         Dim alert As String = Path.Combine(Environment.CurrentDirectory, "charting", "windows", symbol & " Enter Long Alert")
         File.WriteAllText(alert, CStr(shower.Id))

@@ -67,6 +67,8 @@ Public Class LoginTests
             ProgramFixture.Click(fAntenna.menuChgPwd)
             ProgramFixture.WaitFor(Function() ProgramFixture.OnUi(Function() fChangePwd.Visible))
             For Each attempt As String() In {New String() {"demo1234", "newpass1", "newpass2", LangStr(51)}, New String() {"demo1234", "abc", "abc", LangStr(52)}, New String() {"wrong", "newpass1", "newpass1", LangStr(58)}, New String() {"demo1234", "newpass1", "newpass1", LangStr(61)}}
+                ' A refusal's handler may still empty the new passwords after its message.
+                ProgramFixture.WaitFor(Function() ProgramFixture.OnUi(Function() fChangePwd.txtNPwd.Text = "" OrElse fChangePwd.txtPwd.Text = ""))
                 ProgramFixture.OnUi(Function()
                                         fChangePwd.txtAcct.Text = "DEMO"
                                         fChangePwd.txtPwd.Text = attempt(0)
@@ -77,7 +79,7 @@ Public Class LoginTests
                 ProgramFixture.Click(fChangePwd.cmdConfirm)
                 Assert.Equal(attempt(3), ProgramFixture.Answer("OK"))
             Next
-            ProgramFixture.WaitFor(Function() Not ProgramFixture.OnUi(Function() fChangePwd.Visible))
+            ProgramFixture.WaitFor(Function() ProgramFixture.OnUi(Function() Not fChangePwd.Modal))
 
             ProgramFixture.Click(fAntenna.menuCon)
             ProgramFixture.WaitFor(Function() ProgramFixture.OnUi(Function() fJALTALIXLogin.Visible))

@@ -12,6 +12,8 @@ Imports System.Windows.Forms
 ''' "program" collection.
 ''' </summary>
 Public Class ProgramFixture
+    Implements IDisposable
+
     Public ReadOnly Feed As New Backend.FeedServer(9311)
     Public ReadOnly Soap As Backend.SoapServer
     Public ReadOnly Data As New Backend.BackendData(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "backend.txt"))
@@ -42,6 +44,17 @@ Public Class ProgramFixture
         UiThread.IsBackground = True
         UiThread.Start()
         WaitFor(Function() fAntenna IsNot Nothing AndAlso fAntenna.IsHandleCreated AndAlso OnUi(Function() fAntenna.Text.Contains(" -v")))
+    End Sub
+
+    ''' <summary>Ends the program as Program > Exit does, before the test host ends, and
+    ''' finalizes its windows while Mono's GDI+ is still up (its shutdown at exit comes first).</summary>
+    Public Sub Dispose() Implements IDisposable.Dispose
+        If UiThread.IsAlive Then
+            Click(fAntenna.menuExit)
+            UiThread.Join(20000)
+        End If
+        GC.Collect()
+        GC.WaitForPendingFinalizers()
     End Sub
 
     ''' <summary>Queues a click on the UI thread without waiting, for what opens a dialog; a user

@@ -70,7 +70,12 @@ Public Class ServerTests
     Public Sub NewsOpensTheUsersNewsPage()
         ProgramFixture.Connect("DEMO", "demo1234")
         ProgramFixture.Click(fAntenna.mnuDJNews)
-        ProgramFixture.WaitFor(Function() ProgramFixture.OnUi(Function() Application.OpenForms.Cast(Of Form).Any(Function(f) f.Visible AndAlso f.Text.EndsWith("AccChecking.asp?location=JALTALIX&did=DEMO - Internet Explorer"))))
+        Dim page As Func(Of Form) = Function() Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(f) f.Visible AndAlso f.Text.EndsWith("AccChecking.asp?location=JALTALIX&did=DEMO - Internet Explorer"))
+        ProgramFixture.WaitFor(Function() ProgramFixture.OnUi(page) IsNot Nothing)
+        ProgramFixture.OnUi(Function()
+                                page().Close()
+                                Return True
+                            End Function)
         ProgramFixture.Disconnect()
     End Sub
 End Class

@@ -82,6 +82,8 @@ Public Class SymbolTests
                                     fResetSymbol.Close()
                                     Return True
                                 End Function)
+            ' Opened again only once its first showing has ended.
+            ProgramFixture.WaitFor(Function() ProgramFixture.OnUi(Function() Not fResetSymbol.Modal))
         Next
         Assert.Equal({header}, File.ReadAllLines(lastData))
         ProgramFixture.Disconnect()

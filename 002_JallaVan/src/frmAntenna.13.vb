@@ -67,6 +67,8 @@ Partial Public Class frmAntenna
                     ' A reply with fewer than three fields throws here and is swallowed, so the
                     ' timer never starts.
                     pw = collection(2)
+                    ' The login form is filled and submitted on this form's thread.
+                    tmrLogin.SynchronizingObject = Me
                     tmrLogin.Start()
 
                     menuCon.PerformClick()

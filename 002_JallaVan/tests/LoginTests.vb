@@ -1,5 +1,6 @@
 Imports System.Linq
 Imports System.Reflection
+Imports System.Threading
 Imports System.Windows.Forms
 
 <Collection("program")>
@@ -91,6 +92,24 @@ Public Class LoginTests
         Finally
             program.Data.Records("user").First(Function(u) u(0) = "DEMO")(1) = "demo1234"
         End Try
+    End Sub
+
+    ''' <summary>The trading terminal hands its login over as a LOGIN_INFO text posted to the
+    ''' main window a character a message (1024, ended by 0); the program rebuilds it, opens the
+    ''' quote login and submits it.</summary>
+    <Fact>
+    Public Sub LoginHandedOverByTheTerminalConnects()
+        Dim wndProc As MethodInfo = GetType(Form).GetMethod("WndProc", BindingFlags.NonPublic Or BindingFlags.Instance)
+        Using ExecutionContext.SuppressFlow()
+            fAntenna.BeginInvoke(New Action(Sub()
+                                                For Each c As Char In "LOGIN_INFO~:~DEMO~:~demo1234" & ChrW(0)
+                                                    wndProc.Invoke(fAntenna, {Message.Create(fAntenna.Handle, 1024, IntPtr.Zero, New IntPtr(AscW(c)))})
+                                                Next
+                                            End Sub))
+        End Using
+        ProgramFixture.WaitFor(Function() HBOn)
+        Assert.Equal("DEMO", MSRTloginID)
+        ProgramFixture.Disconnect()
     End Sub
 
     ''' <summary>Fills the login form and presses Login without waiting, as its message may follow.</summary>

@@ -73,10 +73,7 @@ Public Class AutoTradeTests
         ProgramFixture.Connect("DEMO", "demo1234")
         ProgramFixture.AddSymbol("HSIF7")
         ConnectFats()
-        fAntenna.BeginInvoke(New Action(Sub()
-                                            fAntenna.fgV.Select(1, 0)
-                                            GetType(Control).GetMethod("OnDoubleClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(fAntenna.fgV, {EventArgs.Empty})
-                                        End Sub))
+        ClickGrid(1, 0, "OnDoubleClick")
         ProgramFixture.WaitFor(Function() ProgramFixture.OnUi(Function() fTradingSetting IsNot Nothing AndAlso fTradingSetting.Visible))
         Dim limit As String = ProgramFixture.OnUi(Function() fTradingSetting.txtPLimit.Text)
         ProgramFixture.OnUi(Function()
@@ -130,12 +127,18 @@ Public Class AutoTradeTests
         ProgramFixture.AddSymbol(symbol)
         program.Feed.Publish("\RealTime\HKFE\" & symbol, ProgramFixture.Fields("P400", "25000", "P410", "25010"))
         ConnectFats()
-        fAntenna.BeginInvoke(New Action(Sub()
-                                            fAntenna.fgV.Select(1, 4)
-                                            GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(fAntenna.fgV, {EventArgs.Empty})
-                                        End Sub))
+        ClickGrid(1, 4, "OnClick")
         ProgramFixture.Answer("Yes")
         ProgramFixture.WaitFor(Function() getTrade(symbol).isTrading)
+    End Sub
+
+    ''' <summary>A user's click (OnClick) or double-click (OnDoubleClick) on a cell of the grid,
+    ''' queued on the UI thread without waiting, as what it does may ask a question.</summary>
+    Private Shared Sub ClickGrid(row As Integer, col As Integer, handler As String)
+        fAntenna.BeginInvoke(New Action(Sub()
+                                            fAntenna.fgV.Select(row, col)
+                                            GetType(Control).GetMethod(handler, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(fAntenna.fgV, {EventArgs.Empty})
+                                        End Sub))
     End Sub
 
     Private Shared Sub ConnectFats()

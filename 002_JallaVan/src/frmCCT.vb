@@ -76,7 +76,7 @@ Public Class frmCCT
         If isPopUpExist_CCT(hwin) = True Then
             writeLog(Now & " CCT - Same PopUp Error Occurs - PopUp ID : " & hwin)
             Me.tmr.Dispose()
-            Me.Dispose()
+            Me.Close()
         End If
 
         Dim Price As Integer
@@ -235,7 +235,6 @@ Public Class frmCCT
             End If
 
             tmr.Dispose()
-            Me.Dispose()
             Me.Close()
         Else
             cd = cd - 1
@@ -243,7 +242,6 @@ Public Class frmCCT
             ' when Countdown started negative. The form then closes with no order and no log line.
             If cd <= -1 Then
                 tmr.Dispose()
-                Me.Dispose()
                 Me.Close()
             End If
         End If

@@ -16,9 +16,9 @@ Public Class AutoTradeTests
     ''' <summary>Connect FATS (O turns green) and turn trading on for a symbol; an Enter Long alert
     ''' raised on the charting stand-in by a process named like the charting program is closed.
     ''' Past the symbol's outstanding limit (out bid + BQ above maxOutBid) it places nothing;
-    ''' within it, after OK on the countdown ticket, it becomes a buy at A1 + BAdj on the trading
-    ''' stand-in; the order comes back on the order feed as outstanding, Recover Orders rebuilds
-    ''' it from the trading service, and Disconnect FATS withdraws it.</summary>
+    ''' within it, when the countdown ticket's countdown ends, it becomes a buy at A1 + BAdj on the
+    ''' trading stand-in; the order comes back on the order feed as outstanding, Recover Orders
+    ''' rebuilds it from the trading service, and Disconnect FATS withdraws it.</summary>
     <Fact>
     Public Sub AlertBecomesAnOrderAndDisconnectFatsWithdrawsIt()
         ConnectWithTradingOn("HSIZ6")
@@ -32,7 +32,7 @@ Public Class AutoTradeTests
         Assert.Equal(placed, program.Data.Orders.Count)
         ts.maxOutBid = limit
 
-        Dim order As String() = OrderFromAlert("HSIZ6")
+        Dim order As String() = OrderFromAlert("HSIZ6", False)
         Assert.Equal({"ACC001", "HSIZ6", "1", "25020", "1", "OS"}, {order(0), order(3), order(5), order(6), order(7), order(10)})
         ProgramFixture.WaitFor(Function() cOrder.outstandingCollection.Count = 1)
 
@@ -52,7 +52,7 @@ Public Class AutoTradeTests
     <Fact>
     Public Sub UntradableAccountWithdrawsTheOrdersAndStopsTrading()
         ConnectWithTradingOn("HSIZ6")
-        Dim order As String() = OrderFromAlert("HSIZ6")
+        Dim order As String() = OrderFromAlert("HSIZ6", True)
         Dim account As String() = program.Data.Records("account").First(Function(a) a(0) = "ACC001")
         account(4) = "F"
         Try
@@ -168,14 +168,16 @@ Public Class AutoTradeTests
     End Sub
 
     ''' <summary>An Enter Long alert window for the symbol, shown by a process named like the
-    ''' charting program, answered OK on the countdown ticket; returns the order it placed.</summary>
-    Private Function OrderFromAlert(symbol As String) As String()
+    ''' charting program, placed by the countdown ticket at once by its OK or when its countdown
+    ''' ends; the main window then takes input again. Returns the order it placed.</summary>
+    Private Function OrderFromAlert(symbol As String, pressOk As Boolean) As String()
         Dim placed As Integer = program.Data.Orders.Count
         Dim shower As Process = RaiseAlert(symbol)
         Try
             ProgramFixture.WaitFor(Function() fCCT IsNot Nothing AndAlso fCCT.IsHandleCreated)
-            fCCT.BeginInvoke(New Action(AddressOf fCCT.cmdOK.PerformClick))
+            If pressOk Then fCCT.BeginInvoke(New Action(AddressOf fCCT.cmdOK.PerformClick))
             ProgramFixture.WaitFor(Function() program.Data.Orders.Count = placed + 1)
+            ProgramFixture.WaitFor(Function() Not fCCT.Modal AndAlso fAntenna.Enabled)
         Finally
             shower.Kill()
         End Try

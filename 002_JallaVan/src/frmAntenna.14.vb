@@ -776,6 +776,8 @@ Partial Public Class frmAntenna
             tmrTradeOccupied = False
             GoTo L1
 L0:
+            ' Disconnect FATS ends this thread with Abort, which Mono hands to this handler.
+            If TypeOf Err.GetException() Is ThreadAbortException Then Exit Sub
             ' Only Err.Description is logged, so the failing contract and alert are not recorded.
             Call modMisc.writeLog(Now & " fAntenna.tmrTrade_Elapsed error: " & Err.Description)
 L1:

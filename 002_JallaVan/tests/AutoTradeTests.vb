@@ -18,7 +18,8 @@ Public Class AutoTradeTests
     ''' Past the symbol's outstanding limit (out bid + BQ above maxOutBid) it places nothing;
     ''' within it, when the countdown ticket's countdown ends, it becomes a buy at A1 + BAdj on the
     ''' trading stand-in; the order comes back on the order feed as outstanding, Recover Orders
-    ''' rebuilds it from the trading service, and Disconnect FATS withdraws it.</summary>
+    ''' rebuilds it from the trading service, and Disconnect FATS withdraws it and ends the alert
+    ''' watcher.</summary>
     <Fact>
     Public Sub AlertBecomesAnOrderAndDisconnectFatsWithdrawsIt()
         ConnectWithTradingOn("HSIZ6")
@@ -44,6 +45,7 @@ Public Class AutoTradeTests
         ProgramFixture.Answer("OK")
         ProgramFixture.WaitFor(Function() order(10) = "WD")
         Assert.False(getTrade("HSIZ6").isTrading)
+        ProgramFixture.WaitFor(Function() Not fAntenna.Thread_GetPopUp.IsAlive, 5)
         ProgramFixture.Disconnect()
     End Sub
 

@@ -406,6 +406,12 @@ ErrHan:
     ''' 3, 5, 7 and 9 show the symbol, outBid, doneBid, outAsk and doneAsk.
     ''' </summary>
     Private Sub updateSB(ByVal inTs As cTradingStatus, ByVal IsDisplay As Boolean)
+        ' The alert watcher calls this from its own thread; the status bar is written on the UI
+        ' thread, re-posted with BeginInvoke, which returns without waiting.
+        If sbMsg.InvokeRequired Then
+            sbMsg.BeginInvoke(New updateSBDelegate(AddressOf updateSB), New Object() {inTs, IsDisplay})
+            Exit Sub
+        End If
         If IsDisplay Then
             If inTs Is Nothing Then
                 sbMsg.Panels(1).Text = ""
@@ -435,6 +441,12 @@ ErrHan:
     ''' it is not, the cast throws, the exception is swallowed and no form opens.
     ''' </summary>
     Public Sub CreateFrmCCT(ByVal tmp As Object)
+        ' Queued on a pool thread by the alert watcher; the ticket is shown on the UI thread,
+        ' re-posted with BeginInvoke, so the pool thread does not wait for it.
+        If Me.InvokeRequired Then
+            Me.BeginInvoke(New WaitCallback(AddressOf CreateFrmCCT), New Object() {tmp})
+            Exit Sub
+        End If
 
         Try
 

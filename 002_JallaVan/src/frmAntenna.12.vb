@@ -121,6 +121,11 @@ DelOrderError:
     Private Sub ChangeButtonColor()
         Dim aCell As C1.Win.C1FlexGrid.CellRange
         Dim tmpRowCount As Integer
+        ' Calls from the alert watcher's thread are re-posted to the UI thread with BeginInvoke.
+        If fgV.InvokeRequired Then
+            fgV.BeginInvoke(New MethodInvoker(AddressOf ChangeButtonColor))
+            Exit Sub
+        End If
         For Each aTradingStatus As cTradingStatus In TradeColl
             tmpRowCount = fgV.FindRow(aTradingStatus.symbol, 0, 0, True, True, False)
             ' A match in row 0 is redirected to row 1, so the style lands on a data cell.

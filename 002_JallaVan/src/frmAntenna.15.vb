@@ -63,6 +63,7 @@ tryAgain:
 
     Private Delegate Sub displayStatusODelegate(ByVal b As Button, ByVal status As Integer)
     Private Delegate Sub displayStatusPDelegate(ByVal b As Button, ByVal status As Integer)
+    Private Delegate Sub updateSBDelegate(ByVal inTs As cTradingStatus, ByVal IsDisplay As Boolean)
 
 
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click

@@ -22,19 +22,22 @@ Public Class PriceTests
 
     ''' <summary>Adding a symbol back-fills its history: the ticks published before, inside the
     ''' morning session, reach the charting program one minute earlier with the change of the day
-    ''' total as volume, LastData.txt keeps the last one, and frmHisFin says the load is done.</summary>
+    ''' total as volume, LastData.txt keeps the last one, and frmHisFin says the load is done.
+    ''' The ticks lie on the last trading day, which Connect works out: the history asked for runs
+    ''' from that day's FutHDAS up to the present, so they lie inside it at any hour.</summary>
     <Fact>
     Public Sub AddingASymbolBackFillsItsHistory()
-        Dim day As String = Now.ToString("d/M/yyyy", Globalization.CultureInfo.InvariantCulture)
+        ProgramFixture.Connect("DEMO", "demo1234")
+        Dim traded As Date = LastTradingDate
+        Dim day As String = traded.ToString("d/M/yyyy", Globalization.CultureInfo.InvariantCulture)
         program.Feed.Publish("\RealTime\HKFE\HSIF7", ProgramFixture.Fields("P11", "25100", "P17", "100", "P201", day & " 10:00:00"))
         program.Feed.Publish("\RealTime\HKFE\HSIF7", ProgramFixture.Fields("P11", "25110", "P17", "130", "P201", day & " 10:00:30"))
         Dim trades As String = IO.Path.Combine(Environment.CurrentDirectory, "charting", "trades.txt")
         IO.File.Delete(trades)
-        ProgramFixture.Connect("DEMO", "demo1234")
         ProgramFixture.AddSymbol("HSIF7")
-        Dim today As String = Now.ToString("yyyy-MM-dd")
-        Assert.Equal({"HSIF7 25100000 1000 0 0 " & today & " 09:59:00", "HSIF7 25110000 1000 30 0 " & today & " 09:59:30"}, IO.File.ReadAllLines(trades))
-        Assert.Equal(Now.Date.AddHours(10).AddSeconds(30), LastDataColl("HSIF7").LastDataTime)
+        Dim tradeDay As String = traded.ToString("yyyy-MM-dd")
+        Assert.Equal({"HSIF7 25100000 1000 0 0 " & tradeDay & " 09:59:00", "HSIF7 25110000 1000 30 0 " & tradeDay & " 09:59:30"}, IO.File.ReadAllLines(trades))
+        Assert.Equal(traded.Date.AddHours(10).AddSeconds(30), LastDataColl("HSIF7").LastDataTime)
         Assert.Contains("""HSIF7""", IO.File.ReadAllText(IO.Path.Combine(Windows.Forms.Application.StartupPath, "LastData.txt")))
         ProgramFixture.Disconnect()
     End Sub
@@ -49,7 +52,8 @@ Public Class PriceTests
         ProgramFixture.AddSymbol("MHIZ6")
         Dim trades As String = IO.Path.Combine(Environment.CurrentDirectory, "charting", "trades.txt")
         IO.File.Delete(trades)
-        Dim day As String = Now.ToString("d/M/yyyy", Globalization.CultureInfo.InvariantCulture)
+        Dim traded As Date = Now.Date
+        Dim day As String = traded.ToString("d/M/yyyy", Globalization.CultureInfo.InvariantCulture)
         For Each tick As String() In {New String() {"25000", "09:15:05", "100"}, New String() {"25010", "09:15:10", "110"}, New String() {"25020", "09:15:20", "130"}}
             program.Feed.Publish("\RealTime\HKFE\MHIZ6", ProgramFixture.Fields("P11", tick(0), "P201", day & " " & tick(1), "P17", tick(2)))
         Next
@@ -57,7 +61,7 @@ Public Class PriceTests
         Assert.False(IO.File.Exists(trades))
         program.Feed.Publish("\RealTime\HKFE\MHIZ6", ProgramFixture.Fields("P11", "25030", "P201", day & " 10:00:00", "P17", "150"))
         ProgramFixture.WaitFor(Function() IO.File.Exists(trades) AndAlso IO.File.ReadAllLines(trades).Length = 2)
-        Dim today As String = Now.ToString("yyyy-MM-dd")
+        Dim today As String = traded.ToString("yyyy-MM-dd")
         Assert.Equal({"MHIZ6 25020000 1000 10 0 " & today & " 09:14:59", "MHIZ6 25030000 1000 20 0 " & today & " 09:59:00"}, IO.File.ReadAllLines(trades))
         ProgramFixture.Disconnect()
     End Sub

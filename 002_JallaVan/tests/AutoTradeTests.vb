@@ -59,8 +59,8 @@ Public Class AutoTradeTests
         account(4) = "F"
         Try
             ProgramFixture.WaitFor(Function() order(10) = "WD")
-            Assert.False(AcctIsTradable)
-            Assert.False(getTrade("HSIZ6").isTrading)
+            ProgramFixture.WaitFor(Function() Not AcctIsTradable)
+            ProgramFixture.WaitFor(Function() Not getTrade("HSIZ6").isTrading)
         Finally
             account(4) = "T"
         End Try

@@ -343,6 +343,8 @@ Module modAntenna
         End Try
 
         Application.Run(fAntenna)
+        ' Disposed here, while GDI+ is up: Mono's finalizer would lay it out as it unlinks fSchSymbol.
+        fAddSymbol.Dispose()
     End Sub
 
 

@@ -361,11 +361,11 @@ Partial Public Class cContractInformation
                 If (c > d) Then
                     futuresMonth.Remove(b)
                     ' Items are their own keys, so Remove by value works. Before:=i puts b ahead
-                    ' of a, and after a is removed, Before:=j lands a where b was, so the pair
+                    ' of a, and after a is removed, After:=j - 1 lands a where b was, so the pair
                     ' swaps places.
                     futuresMonth.Add(b, b, i)
                     futuresMonth.Remove(a)
-                    futuresMonth.Add(a, a, j)
+                    futuresMonth.Add(a, a, , j - 1)
                     a = b
                 End If
             Next
@@ -561,11 +561,14 @@ Partial Public Class cContractInformation
         Try
             yearLast = Integer.Parse(inputYearLastDigit)
             yearRtn = Math.Truncate(DateTime.Now.Year / 10) * 10 + yearLast
-            ' The year is the one in the current decade ending in the digit, moved ten years on
-            ' when it is five or more years away. In a year ending in 8, digit 2 gives the next
+            ' The year is the one in the current decade ending in the digit, moved ten years back
+            ' when it is five or more years ahead and ten years on when it is five or more years
+            ' behind. In a year ending in 8, digit 2 gives the next
             ' decade's year ending in 2. Non-digit or empty input returns 0.
             If Math.Abs(DateTime.Now.Year - yearRtn) < 5 Then
                 Return CInt(yearRtn)
+            ElseIf yearRtn > DateTime.Now.Year Then
+                Return CInt(yearRtn - 10)
             Else
                 Return CInt(yearRtn + 10)
             End If

@@ -348,28 +348,48 @@ Public Class cOrder
                 If collectionType = 1 Then
                     ' Indexing a Collection with a String looks up by key, not by position. The
                     ' late-bound .orderNo only forces the lookup to happen.
-                    orderNoValue = pendingCollection(CStr(orderNo)).orderNo
+                    SyncLock _pendingLock
+                        orderNoValue = pendingCollection(CStr(orderNo)).orderNo
+                    End SyncLock
                 ElseIf collectionType = 2 Then
-                    orderNoValue = outstandingCollection(CStr(orderNo)).orderNo
+                    SyncLock _outstandingLock
+                        orderNoValue = outstandingCollection(CStr(orderNo)).orderNo
+                    End SyncLock
                 ElseIf collectionType = 3 Then
-                    orderNoValue = needApprovalCollection(CStr(orderNo)).orderNo
+                    SyncLock _NALock
+                        orderNoValue = needApprovalCollection(CStr(orderNo)).orderNo
+                    End SyncLock
                 ElseIf collectionType = 4 Then
-                    orderNoValue = doneCollection(CStr(orderNo)).orderNo
+                    SyncLock _doneLock
+                        orderNoValue = doneCollection(CStr(orderNo)).orderNo
+                    End SyncLock
                 ElseIf collectionType = 5 Then
-                    orderNoValue = amendCollection(CStr(orderNo)).orderNo
+                    SyncLock _amendLock
+                        orderNoValue = amendCollection(CStr(orderNo)).orderNo
+                    End SyncLock
                 End If
                 result = True
             ElseIf futuresType = FUTURESTYPE_FOREIGN_FUTURES Then
                 If collectionType = 1 Then
-                    orderNoValue = pendingCollectionFF(CStr(orderNo)).orderNo
+                    SyncLock _pendingLockFF
+                        orderNoValue = pendingCollectionFF(CStr(orderNo)).orderNo
+                    End SyncLock
                 ElseIf collectionType = 2 Then
-                    orderNoValue = outstandingCollectionFF(CStr(orderNo)).orderNo
+                    SyncLock _outstandingLockFF
+                        orderNoValue = outstandingCollectionFF(CStr(orderNo)).orderNo
+                    End SyncLock
                 ElseIf collectionType = 3 Then
-                    orderNoValue = needApprovalCollectionFF(CStr(orderNo)).orderNo
+                    SyncLock _NALockFF
+                        orderNoValue = needApprovalCollectionFF(CStr(orderNo)).orderNo
+                    End SyncLock
                 ElseIf collectionType = 4 Then
-                    orderNoValue = doneCollectionFF(CStr(orderNo)).orderNo
+                    SyncLock _doneLockFF
+                        orderNoValue = doneCollectionFF(CStr(orderNo)).orderNo
+                    End SyncLock
                 ElseIf collectionType = 5 Then
-                    orderNoValue = amendCollectionFF(CStr(orderNo)).orderNo
+                    SyncLock _amendLockFF
+                        orderNoValue = amendCollectionFF(CStr(orderNo)).orderNo
+                    End SyncLock
                 End If
                 result = True
             End If
@@ -481,8 +501,8 @@ Public Class cOrder
 
     ''' <summary>
     ''' This builds the warning text from the values passed in. Only the order number and time come
-    ''' from the stored order, and only local futures lists are searched for the time. No list lock
-    ''' is taken while searching.
+    ''' from the stored order, and only local futures lists are searched for the time. Each list's
+    ''' lock is held while that list is searched.
     ''' </summary>
     Public Shared Function createDuplicatedOrderMessage(ByVal account As String, ByVal contract As String, ByVal buy As Integer, ByVal price As Decimal, ByVal quantity As Long) As String
 
@@ -505,49 +525,55 @@ Public Class cOrder
                 ' time is taken from the done list instead.
                 If isLastEnteredOrderCancelled Then
                     'search in done collection
-                    For Each anOrder As cOrder In cOrder.doneCollection
-                        ' In the done list, the match is on referenceNo, not orderNo. For a
-                        ' foreign order, createOrder sets referenceNo to the order's own number
-                        ' when it was 0.
-                        If anOrder.referenceNo = duplicateOrder.orderNo Then
-                            Try
-                                ' When createOrder reformatted it, orderTime holds only a time,
-                                ' and Date.Parse then fills in the current date. A failed parse
-                                ' leaves orderDateTime at its default value.
-                                orderDateTime = Date.Parse(anOrder.orderTime)
-                            Catch ex As Exception
-
-                            End Try
-                            foundDateTime = True
-                            Exit For
-                        End If
-                    Next
-                Else
-                    ' Pending is searched first, and outstanding only when pending has no match.
-                    ' The first match wins.
-                    For Each anOrder As cOrder In cOrder.pendingCollection
-                        If anOrder.orderNo = duplicateOrder.orderNo Then
-                            Try
-                                orderDateTime = Date.Parse(anOrder.orderTime)
-                            Catch ex As Exception
-
-                            End Try
-                            foundDateTime = True
-                            Exit For
-                        End If
-                    Next
-                    If Not foundDateTime Then
-                        For Each anOrder As cOrder In cOrder.outstandingCollection
-                            If anOrder.orderNo = duplicateOrder.orderNo Then
+                    SyncLock _doneLock
+                        For Each anOrder As cOrder In cOrder.doneCollection
+                            ' In the done list, the match is on referenceNo, not orderNo. For a
+                            ' foreign order, createOrder sets referenceNo to the order's own number
+                            ' when it was 0.
+                            If anOrder.referenceNo = duplicateOrder.orderNo Then
                                 Try
+                                    ' When createOrder reformatted it, orderTime holds only a time,
+                                    ' and Date.Parse then fills in the current date. A failed parse
+                                    ' leaves orderDateTime at its default value.
                                     orderDateTime = Date.Parse(anOrder.orderTime)
+                                    foundDateTime = True
                                 Catch ex As Exception
 
                                 End Try
-                                foundDateTime = True
                                 Exit For
                             End If
                         Next
+                    End SyncLock
+                Else
+                    ' Pending is searched first, and outstanding only when pending has no match.
+                    ' The first match wins.
+                    SyncLock _pendingLock
+                        For Each anOrder As cOrder In cOrder.pendingCollection
+                            If anOrder.orderNo = duplicateOrder.orderNo Then
+                                Try
+                                    orderDateTime = Date.Parse(anOrder.orderTime)
+                                    foundDateTime = True
+                                Catch ex As Exception
+
+                                End Try
+                                Exit For
+                            End If
+                        Next
+                    End SyncLock
+                    If Not foundDateTime Then
+                        SyncLock _outstandingLock
+                            For Each anOrder As cOrder In cOrder.outstandingCollection
+                                If anOrder.orderNo = duplicateOrder.orderNo Then
+                                    Try
+                                        orderDateTime = Date.Parse(anOrder.orderTime)
+                                        foundDateTime = True
+                                    Catch ex As Exception
+
+                                    End Try
+                                    Exit For
+                                End If
+                            Next
+                        End SyncLock
                     End If
                 End If
 

@@ -66,7 +66,7 @@ Public Class cWriteHistoryDoer
             ' Type 1 does not resume across days: if the saved time is from an earlier day, it
             ' restarts from today at StkHDAS.
             If SymbolTypeNo = 1 Then
-                If LastDataColl(symbol).LastDataTime.Day <> Now.Day Then
+                If LastDataColl(symbol).LastDataTime.Date <> Now.Date Then
                     LastDataColl(symbol).LastDataTime = CDate(Now.Day & " " & Now.Month & " " & Now.Year & " " & StkHDAS)
                 End If
             End If

@@ -275,8 +275,8 @@ Partial Public Class frmAntenna
     End Sub
 
     Private Sub menuDisconFATS_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles menuDisconFATS.Click
-        ' Any error jumps to ErrHan, which only logs it, so every later step is skipped, including
-        ' re-enabling menuConFATS. If the user never logged on, both thread fields are still
+        ' Any error jumps to ErrHan, which logs it and resumes at the next statement, so later
+        ' steps such as re-enabling menuConFATS still run. If the user never logged on, both thread fields are still
         ' Nothing, so the first Abort call raises an error and lands here.
         On Error GoTo ErrHan
 
@@ -318,6 +318,7 @@ Partial Public Class frmAntenna
         Exit Sub
 ErrHan:
         writeLog(Now & " fAntenna.menuDisconFATS_Click error: " & Err.Description)
+        Resume Next
     End Sub
     Private Sub fgV_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles fgV.Click
         Dim cRange As C1.Win.C1FlexGrid.CellRange
@@ -438,7 +439,7 @@ ErrHan:
 #End Region
     ''' <summary>
     ''' The single Object parameter matches ParameterizedThreadStart. tmp must be a clsParameter. If
-    ''' it is not, the cast throws, the exception is swallowed and no form opens.
+    ''' it is not, the cast throws, the exception is logged and no form opens.
     ''' </summary>
     Public Sub CreateFrmCCT(ByVal tmp As Object)
         ' Queued on a pool thread by the alert watcher; the ticket is shown on the UI thread,
@@ -459,6 +460,7 @@ ErrHan:
             ' ShowDialog blocks the calling thread until frmCCT is closed.
             fCCT.ShowDialog()
         Catch ex As Exception
+            writeLog(Now & " fAntenna.CreateFrmCCT error: " & ex.Message)
         End Try
 
     End Sub

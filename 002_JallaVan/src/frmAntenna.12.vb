@@ -128,9 +128,9 @@ DelOrderError:
         End If
         For Each aTradingStatus As cTradingStatus In TradeColl
             tmpRowCount = fgV.FindRow(aTradingStatus.symbol, 0, 0, True, True, False)
-            ' A match in row 0 is redirected to row 1, so the style lands on a data cell.
+            ' A match in row 0 is searched again from row 1, so the style lands on a data cell.
             If tmpRowCount = 0 Then
-                tmpRowCount = fgV.FindRow(aTradingStatus.symbol, 0, 0, True, True, False)
+                tmpRowCount = fgV.FindRow(aTradingStatus.symbol, 1, 0, True, True, False)
                 If tmpRowCount = 0 Then tmpRowCount = 1
             End If
             aCell = fgV.GetCellRange(tmpRowCount, 4)

@@ -36,12 +36,14 @@ tryAgain:
 
         Catch webex As System.Net.WebException
             ' A timeout reconnects and retries at once, skipping the two-second wait. Other web
-            ' errors just wait and retry.
+            ' errors are logged, then wait and retry. A failed call keeps the previous value.
             If webex.Status = WebExceptionStatus.Timeout Then
                 FatsWsTimeout = True
                 writeLog("frmAntenna.tmrChkMS_Elapsed Error, Err No: " & Err.Number & ", Desc: " & Err.Description)
                 reconnectRM()
                 GoTo tryAgain
+            Else
+                writeLog("frmAntenna.tmrChkMS_Elapsed Error, Err No: " & Err.Number & ", Desc: " & Err.Description)
             End If
         Catch ex As Exception
             Select Case i

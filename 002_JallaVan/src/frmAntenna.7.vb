@@ -187,7 +187,7 @@ Partial Public Class frmAntenna
                         Else
                             Dim index As Integer
                             index = -1
-                            index = fgV.FindRow(SSSrhObj, 0, 0, True, True, False)
+                            index = fgV.FindRow(If(FeedColl(SSSrhObj).STypeNo = "7", ForeignFuturesDefaultContract.CyrirelFormToRaw(SSSrhObj), SSSrhObj), 0, 0, True, True, False)
                             If Not index = -1 Then
                                 rngCell = fgV.GetCellRange(index, 4)
                                 rngCell.Style = fgV.Styles.Item(CType(20, C1.Win.C1FlexGrid.CellStyleEnum))

@@ -49,8 +49,8 @@ Partial Public Class frmChangePwd
             txtCPwd.Focus()
             Exit Sub
         End If
-        ' The match and length checks use the text as typed, but the service call sends trimmed
-        ' values.
+        ' The match check uses the text as typed; the length checks and the service call use
+        ' trimmed values.
         If Not txtNPwd.Text = txtCPwd.Text Then
             MsgBox(LangStr(51), 48, LangStr(0))
             txtNPwd.Text = ""
@@ -59,14 +59,14 @@ Partial Public Class frmChangePwd
             Exit Sub
         End If
         ' Accepted length is 4 to 15 characters inclusive.
-        If txtNPwd.Text.Length < 4 Then
+        If Trim(txtNPwd.Text).Length < 4 Then
             MsgBox(LangStr(52), 48, LangStr(0))
             txtNPwd.Text = ""
             txtCPwd.Text = ""
             txtNPwd.Focus()
             Exit Sub
         End If
-        If txtNPwd.Text.Length > 15 Then
+        If Trim(txtNPwd.Text).Length > 15 Then
             MsgBox(LangStr(53), 48, LangStr(0))
             txtNPwd.Text = ""
             txtCPwd.Text = ""

@@ -60,14 +60,15 @@ Public Class LoginTests
         ProgramFixture.Disconnect()
     End Sub
 
-    ''' <summary>Change Password refuses a mismatch itself, shows the server's W message for a
-    ''' wrong old password, and changes it with the right one; the next login needs the new one.</summary>
+    ''' <summary>Change Password refuses a mismatch and a new password under four characters once
+    ''' trimmed itself, shows the server's W message for a wrong old password, and changes it with
+    ''' the right one; the next login needs the new one.</summary>
     <Fact>
     Public Sub ChangePasswordChangesTheNextLogin()
         Try
             ProgramFixture.Click(fAntenna.menuChgPwd)
             ProgramFixture.WaitFor(Function() ProgramFixture.OnUi(Function() fChangePwd.Visible))
-            For Each attempt As String() In {New String() {"demo1234", "newpass1", "newpass2", LangStr(51)}, New String() {"demo1234", "abc", "abc", LangStr(52)}, New String() {"wrong", "newpass1", "newpass1", LangStr(58)}, New String() {"demo1234", "newpass1", "newpass1", LangStr(61)}}
+            For Each attempt As String() In {New String() {"demo1234", "newpass1", "newpass2", LangStr(51)}, New String() {"demo1234", "abc", "abc", LangStr(52)}, New String() {"demo1234", "abc ", "abc ", LangStr(52)}, New String() {"wrong", "newpass1", "newpass1", LangStr(58)}, New String() {"demo1234", "newpass1", "newpass1", LangStr(61)}}
                 ' A refusal's handler may still empty the new passwords after its message.
                 ProgramFixture.WaitFor(Function() ProgramFixture.OnUi(Function() fChangePwd.txtNPwd.Text = "" OrElse fChangePwd.txtPwd.Text = ""))
                 ProgramFixture.OnUi(Function()

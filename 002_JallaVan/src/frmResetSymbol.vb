@@ -27,27 +27,30 @@ Public Class frmResetSymbol
         If Dir(Application.StartupPath & "\LastData.txt") <> "" Then
             FSName = FreeFile()
             FileOpen(FSName, Application.StartupPath & "\LastData.txt", OpenMode.Input)
-            Dim tmpStr1, tmpStr2, ln As String
-            ln = LineInput(FSName)
-            i = 1
-            ' If the header line is not a date, no rows are listed and every button is disabled.
-            If IsDate(ln) Then
-                lastDate = ln
-                Do While Not EOF(FSName)
-                    Input(FSName, tmpStr1)
-                    Input(FSName, tmpStr2)
-                    ' Records whose date fails IsDate are not listed, so a later reset rewrite
-                    ' leaves them out of the file.
-                    If IsDate(tmpStr2) Then
-                        ln = tmpStr1 & "," & tmpStr2
-                        rowString.Add(ln, CStr(i))
-                        Me.fgRstSymbol.AddItem(tmpStr1)
-                        Me.fgRstSymbol.Item(i, 1) = tmpStr2
-                        i += 1
-                    End If
-                Loop
-            End If
-            FileClose(FSName)
+            Try
+                Dim tmpStr1, tmpStr2, ln As String
+                ln = LineInput(FSName)
+                i = 1
+                ' If the header line is not a date, no rows are listed and every button is disabled.
+                If IsDate(ln) Then
+                    lastDate = ln
+                    Do While Not EOF(FSName)
+                        Input(FSName, tmpStr1)
+                        Input(FSName, tmpStr2)
+                        ' Records whose date fails IsDate are not listed, so a later reset rewrite
+                        ' leaves them out of the file.
+                        If IsDate(tmpStr2) Then
+                            ln = tmpStr1 & "," & tmpStr2
+                            rowString.Add(ln, CStr(i))
+                            Me.fgRstSymbol.AddItem(tmpStr1)
+                            Me.fgRstSymbol.Item(i, 1) = tmpStr2
+                            i += 1
+                        End If
+                    Loop
+                End If
+            Finally
+                FileClose(FSName)
+            End Try
 
 
         End If

@@ -16,31 +16,39 @@ Module modAOBuffer
 
     Public Sub SendAOBufferToMetaStock()
         Dim ret As Integer
+        Dim errCode As Integer
+        Dim done As Integer = 0
         Try
             If colAOBuffer.Count > 0 Then
 
                 Dim obj As clsAOBuffer
                 For Each obj In colAOBuffer
                     With obj
-                        ' Date comes from IDate, but time of day from ImportT, hour shifted by
-                        ' HourAdj.
+                        ' Date comes from IDate and time of day from ImportT, shifted back by
+                        ' HourAdj hours; the date moves with the shift.
+                        Dim t As Date = .IDate.Date.Add(.ImportT.TimeOfDay).AddHours(-HourAdj)
                         ret = SendTrade(.key, .price, 0, 0, 0, _
-                       0, 0, 1000, .qty, 0, .IDate.Year, .IDate.Month, .IDate.Day, _
-                       .ImportT.Hour - HourAdj, .ImportT.Minute, .ImportT.Second, 0)
+                       0, 0, 1000, .qty, 0, t.Year, t.Month, t.Day, _
+                       t.Hour, .ImportT.Minute, .ImportT.Second, errCode)
+                        done += 1
 
                         writeSendTradeLog("ticker:" & .key & ",Trade:" & .price & ",tvolume:" & .qty & ",cvolume:" & _
-                         0 & ",iHour:" & .ImportT.Hour - HourAdj & _
-                          ",iMinutes:" & .ImportT.Minute & ",iSecond:" & .ImportT.Second & ",errCode:" & 0)
+                         0 & ",iHour:" & t.Hour & _
+                          ",iMinutes:" & .ImportT.Minute & ",iSecond:" & .ImportT.Second & ",errCode:" & errCode)
                     End With
 
                 Next
-                ' Replaced only after every trade is sent; if any send or log call throws, the
-                ' whole buffer is kept, so trades already sent go out again next call.
+                ' Replaced only after every trade is sent; if any send or log call throws, only
+                ' the trades not yet sent are kept for the next call.
                 colAOBuffer = New Collection
 
             End If
         Catch e As Exception
-
+            Dim kept As New Collection
+            For i As Integer = done + 1 To colAOBuffer.Count
+                kept.Add(colAOBuffer(i))
+            Next
+            colAOBuffer = kept
         End Try
 
     End Sub

@@ -427,6 +427,7 @@ L0:
         FileClose(1)
         Exit Sub
 L0:
+        FileClose(1)
         writeLog(Now & " fAntenna.LoadLastTrade error: " & Err.Description)
     End Sub
 
@@ -456,6 +457,7 @@ L0:
         FileClose(1)
         Exit Sub
 L0:
+        FileClose(1)
         writeLog(Now & " fAntenna.SaveLastTrade error: " & Err.Description)
     End Sub
 
@@ -1108,6 +1110,7 @@ L0:
         FileClose(f)
         Exit Sub
 L0:
+        If f <> 0 Then FileClose(f)
         writeLog("modAntenna.LastDataSave Error, Err No: " & _
                  Err.Number & ", Desc: " & Err.Description)
     End Sub
@@ -1192,6 +1195,7 @@ L0:
         FileClose(f)
         Exit Sub
 L0:
+        If f <> 0 Then FileClose(f)
         writeLog("modAntenna.LastDataLoad Error, Err No: " & _
                  Err.Number & ", Desc: " & Err.Description)
 
@@ -1449,16 +1453,22 @@ L0:
         ' main #
         If CInt(Digits1(0)) < CInt(Digits2(0)) Then
             Return True
+        ElseIf CInt(Digits1(0)) > CInt(Digits2(0)) Then
+            Return False
         End If
 
         ' major #
         If CInt(Digits1(1)) < CInt(Digits2(1)) Then
             Return True
+        ElseIf CInt(Digits1(1)) > CInt(Digits2(1)) Then
+            Return False
         End If
 
         ' minor #
         If CInt(Digits1(2)) < CInt(Digits2(2)) Then
             Return True
+        ElseIf CInt(Digits1(2)) > CInt(Digits2(2)) Then
+            Return False
         End If
 
         ' revision #

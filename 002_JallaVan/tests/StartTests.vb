@@ -35,9 +35,10 @@ Public Class StartTests
     End Sub
 
     ''' <summary>With a newer version on the quote service, the next start opens the update
-    ''' notice.</summary>
+    ''' notice; a lower main number is older, whatever the numbers after it.</summary>
     <Fact>
     Public Sub NewerVersionOnTheServerOpensTheUpdateNotice()
+        Assert.False(checkVersion(AntennaVersion, "1.3.0.0"))
         Dim version As String() = program.Data.Records("version").First()
         version(0) = "2.3.0.0"
         Try

@@ -340,7 +340,7 @@ Module modLanguage
                 langString(246) = "Sell"
                 langString(247) = "Last"
                 langString(248) = "Weight"
-                langString(249) = "平均價"
+                langString(249) = "Average Price"
                 langString(250) = "T'over"
                 langString(251) = "Pre Clse"
                 langString(252) = "Last"
@@ -2234,7 +2234,7 @@ Module modLanguage
                 ' This value carries the same invisible U+FEFF character inside the word, so its
                 ' length and its comparisons differ from a plain "Delta" label.
                 langString(197) = "组合D" & ChrW(&HFEFF) & "elta"
-                langString(198) = "D" & ChrW(&HFEFF) & "lta"
+                langString(198) = "Delta"
                 langString(199) = "重整交易完成"
 
                 '----------------------------------------------------------------

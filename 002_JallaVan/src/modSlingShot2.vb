@@ -97,8 +97,8 @@ Module modSlingShot2
     End Function
 
     Public Function SLS_GetListOfFields(ByVal id As Integer, ByVal svcStr As String, ByVal key As String, ByVal address As FieldListUpdateCallBack) As Boolean
-        GetFieldList(id, svcStr, key, address)
-        Return True
+        m_myFieldListUpdateCallBack = address
+        Return GetFieldList(id, svcStr, key, m_myFieldListUpdateCallBack)
     End Function
 
 	
@@ -141,7 +141,7 @@ Module modSlingShot2
     'Resume Update
     Public Function SLS_ResumeUpdate(ByVal id As Integer, ByVal SvcStr As String, ByVal StrKey As String) As Integer
         Try
-            ResumeUpdate(id, SvcStr, StrKey)
+            SLS_ResumeUpdate = ResumeUpdate(id, SvcStr, StrKey)
         Catch e As Exception
         End Try
     End Function
@@ -149,7 +149,7 @@ Module modSlingShot2
 	'SetFidPrefixString
     Public Function SLS_SetFidPrefixString(ByVal SvcId As Integer, ByVal StrPrefix As String, ByVal Len As Integer) As Integer
         Try
-            SetFidPrefixString(SvcId, StrPrefix, Len)
+            SLS_SetFidPrefixString = SetFidPrefixString(SvcId, StrPrefix, Len)
         Catch e As Exception
         End Try
     End Function
@@ -158,7 +158,7 @@ Module modSlingShot2
     'Slingshot Subscribe method
     Public Function Pmp_SubscribeRequest(ByVal SvcId As Integer, ByVal Feed As String, ByVal IsEnable As Integer, ByVal Param As String) As Integer
         Try
-            PmpSubscribeRequest(SvcId, Feed, IsEnable, Param)
+            Pmp_SubscribeRequest = PmpSubscribeRequest(SvcId, Feed, IsEnable, Param)
         Catch e As Exception
         End Try
     End Function

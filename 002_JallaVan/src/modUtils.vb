@@ -10,6 +10,8 @@ Module modUtils
             searchYear = Year(Date.Now) - Year(Date.Now) Mod 10 + searchYearLastDigit
             If Math.Abs(Year(Date.Now) - searchYear) < 5 Then
                 Return CInt(searchYear)
+            ElseIf searchYear > Year(Date.Now) Then
+                Return CInt(searchYear - 10)
             Else
                 Return CInt(searchYear + 10)
             End If

@@ -72,7 +72,7 @@ Module modWinApi
         If showWindow Then
             SetWindowPos(inHwnd, HWND_TOPMOST, 0, 0, 0, 0, SWP_SHOWWINDOW Or SWP_NOMOVE Or SWP_NOSIZE)
         Else
-            SetWindowPos(inHwnd, HWND_TOPMOST, 0, 0, 0, 0, SWP_NOMOVE Or SWP_NOSIZE)
+            SetWindowPos(inHwnd, HWND_NOTOPMOST, 0, 0, 0, 0, SWP_NOMOVE Or SWP_NOSIZE)
         End If
     End Function
 

@@ -64,11 +64,10 @@ Partial Public Class frmAntenna
                             ' whatever their type.
                             If SSSrhObj.EndsWith("_INDEX") Then
                                 If LastSymExist(SSSrhObj) Then
-                                    Dim lastday As Object = LastDataColl.Item(SSSrhObj).LastDataTime.Day
-                                    Dim nowday = Now.Day
-                                    ' Only the day-of-month numbers are compared. When they are
-                                    ' equal, .ldate keeps its default and the stored LastDataTime
-                                    ' is left as it is.
+                                    Dim lastday As Object = LastDataColl.Item(SSSrhObj).LastDataTime.Date
+                                    Dim nowday = Now.Date
+                                    ' Whole dates are compared. When they are equal, .ldate keeps
+                                    ' its default and the stored LastDataTime is left as it is.
                                     If lastday <> nowday Then
                                         ' This builds the date as "day month year" plus StkHDAS.
                                         ' For example, day 5 and month 4 start the string with "5
@@ -83,8 +82,8 @@ Partial Public Class frmAntenna
 
                             ElseIf FeedColl(SSSrhObj).STypeNo = 6 Then 'interest rate
                                 If LastSymExist(SSSrhObj) Then
-                                    Dim lastday As Object = LastDataColl.Item(SSSrhObj).LastDataTime.Day
-                                    Dim nowday As Integer = Now.Day
+                                    Dim lastday As Object = LastDataColl.Item(SSSrhObj).LastDataTime.Date
+                                    Dim nowday As Date = Now.Date
                                     If lastday <> nowday Then
                                         .ldate = Now.Day & " " & Now.Month & " " & Now.Year & " " & StkHDAS
                                         LastDataColl.Item(SSSrhObj).LastDataTime = CDate(Now.Day & " " & Now.Month & " " & Now.Year & " " & StkHDAS)
@@ -105,8 +104,8 @@ Partial Public Class frmAntenna
                                 End If
                             ElseIf FeedColl(SSSrhObj).STypeNo = 8 Then
                                 If LastSymExist(SSSrhObj) Then
-                                    Dim lastday As Object = LastDataColl.Item(SSSrhObj).LastDataTime.Day
-                                    Dim nowday As Integer = Now.Day
+                                    Dim lastday As Object = LastDataColl.Item(SSSrhObj).LastDataTime.Date
+                                    Dim nowday As Date = Now.Date
                                     If lastday <> nowday Then
                                         ' Type 8 reuses the stored LastDataTime instead of
                                         ' building today's date.

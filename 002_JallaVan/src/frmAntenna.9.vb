@@ -84,7 +84,7 @@ Partial Public Class frmAntenna
                     .ldqty = -1
                     If Syml.EndsWith("_INDEX") = True Then
                         If LastSymExist(Syml) = True Then
-                            If LastDataColl.Item(Syml).LastDataTime.Day <> Now.Day Then
+                            If LastDataColl.Item(Syml).LastDataTime.Date <> Now.Date Then
                                 ' The string is parsed by CDate under the current culture, so its
                                 ' date order decides how day and month are read.
                                 .ldate = CDate(Now.Day & " " & Now.Month & " " & Now.Year & " " & StkHDAS)
@@ -99,7 +99,7 @@ Partial Public Class frmAntenna
                         Continue Do
                     ElseIf FeedColl.Item(Syml).STypeNo = 6 Then
                         If LastSymExist(Syml) = True Then
-                            If LastDataColl.Item(Syml).LastDataTime.Day <> Now.Day Then
+                            If LastDataColl.Item(Syml).LastDataTime.Date <> Now.Date Then
                                 .ldate = CDate(Now.Day & " " & Now.Month & " " & Now.Year & " " & StkHDAS)
                                 LastDataColl.Item(Syml).LastDataTime = CDate(Now.Day & " " & Now.Month & " " & Now.Year & " " & StkHDAS)
                             End If
@@ -115,7 +115,7 @@ Partial Public Class frmAntenna
                         End If
                     ElseIf FeedColl.Item(Syml).STypeNo = 8 Then 'ff symbol
                         If LastSymExist(Syml) = True Then
-                            If LastDataColl.Item(Syml).LastDataTime.Day <> Now.Day Then
+                            If LastDataColl.Item(Syml).LastDataTime.Date <> Now.Date Then
                                 .ldate = LastDataColl.Item(Syml).LastDataTime
                             End If
                         Else

@@ -7,6 +7,6 @@ dotnet build JallaVan.sln
 export MONO_IOMAP=all
 mono stubs/Backend/bin/Debug/net48/Backend.exe 9300 &
 trap 'kill $!' EXIT
-cd 002_JallaVan/src/bin/Debug/net48
+cd JallaVan/src/bin/Debug/net48
 sed -i 's|key="ServerAddress" value="[^"]*"|key="ServerAddress" value="http://127.0.0.1:9300"|' JallaVan.exe.config
 mono JallaVan.exe

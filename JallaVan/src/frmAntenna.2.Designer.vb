@@ -1,4 +1,0 @@
-Partial Class frmAntenna
-    Inherits System.Windows.Forms.Form
-
-End Class

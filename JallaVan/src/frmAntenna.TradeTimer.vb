@@ -225,7 +225,7 @@ Partial Public Class frmAntenna
                                         pWinText = Mid(mTS.symbol, Len(mTS.symbol) - 1, 1)
                                         selfMonth = cContractInformation.getFuturesMonthIndexFromCode(pWinText) + 1
                                         pWinText = Strings.Right(mTS.symbol, 1)
-                                        selfYear = CInt(CStr(cContractInformation.getYearFromCode(pWinText)))
+                                        selfYear = cContractInformation.getYearFromCode(pWinText)
                                         selfAcct = cAccountInformation.getAccount(1, TradingAcct)
                                         ' A buy is priced from the ask level picked by selA (1 to
                                         ' 5) plus BAdj. For any other selA, pFrom keeps whatever
@@ -279,7 +279,7 @@ Partial Public Class frmAntenna
                                 pWinText = Mid(mTS.symbol, Len(mTS.symbol) - 1, 1)
                                 selfMonth = cContractInformation.getFuturesMonthIndexFromCode(pWinText) + 1
                                 pWinText = Strings.Right(mTS.symbol, 1)
-                                selfYear = CInt(CStr(cContractInformation.getYearFromCode(pWinText)))
+                                selfYear = cContractInformation.getYearFromCode(pWinText)
                                 selfAcct = cAccountInformation.getAccount(1, TradingAcct)
                                 Select Case mTS.selA
                                     Case 1
@@ -351,7 +351,7 @@ Partial Public Class frmAntenna
                                         pWinText = Mid(mTS.symbol, Len(mTS.symbol) - 1, 1)
                                         selfMonth = cContractInformation.getFuturesMonthIndexFromCode(pWinText) + 1
                                         pWinText = Strings.Right(mTS.symbol, 1)
-                                        selfYear = CInt(CStr(cContractInformation.getYearFromCode(pWinText)))
+                                        selfYear = cContractInformation.getYearFromCode(pWinText)
                                         selfAcct = cAccountInformation.getAccount(1, TradingAcct)
                                         Select Case mTS.selA
                                             Case 1
@@ -397,7 +397,7 @@ Partial Public Class frmAntenna
                                 pWinText = Mid(mTS.symbol, Len(mTS.symbol) - 1, 1)
                                 selfMonth = cContractInformation.getFuturesMonthIndexFromCode(pWinText) + 1
                                 pWinText = Strings.Right(mTS.symbol, 1)
-                                selfYear = CInt(CStr(cContractInformation.getYearFromCode(pWinText)))
+                                selfYear = cContractInformation.getYearFromCode(pWinText)
                                 selfAcct = cAccountInformation.getAccount(1, TradingAcct)
                                 Select Case mTS.selA
                                     Case 1
@@ -464,7 +464,7 @@ Partial Public Class frmAntenna
                                         pWinText = Mid(mTS.symbol, Len(mTS.symbol) - 1, 1)
                                         selfMonth = cContractInformation.getFuturesMonthIndexFromCode(pWinText) + 1
                                         pWinText = Strings.Right(mTS.symbol, 1)
-                                        selfYear = CInt(CStr(cContractInformation.getYearFromCode(pWinText)))
+                                        selfYear = cContractInformation.getYearFromCode(pWinText)
                                         selfAcct = cAccountInformation.getAccount(1, TradingAcct)
                                         ' A sell is priced from the bid level picked by selB (1 to
                                         ' 5) plus AAdj. For any other selB, pFrom keeps its last
@@ -513,7 +513,7 @@ Partial Public Class frmAntenna
                                 pWinText = Mid(mTS.symbol, Len(mTS.symbol) - 1, 1)
                                 selfMonth = cContractInformation.getFuturesMonthIndexFromCode(pWinText) + 1
                                 pWinText = Strings.Right(mTS.symbol, 1)
-                                selfYear = CInt(CStr(cContractInformation.getYearFromCode(pWinText)))
+                                selfYear = cContractInformation.getYearFromCode(pWinText)
                                 selfAcct = cAccountInformation.getAccount(1, TradingAcct)
                                 Select Case mTS.selB
                                     Case 1
@@ -582,7 +582,7 @@ Partial Public Class frmAntenna
                                         pWinText = Mid(mTS.symbol, Len(mTS.symbol) - 1, 1)
                                         selfMonth = cContractInformation.getFuturesMonthIndexFromCode(pWinText) + 1
                                         pWinText = Strings.Right(mTS.symbol, 1)
-                                        selfYear = CInt(CStr(cContractInformation.getYearFromCode(pWinText)))
+                                        selfYear = cContractInformation.getYearFromCode(pWinText)
                                         selfAcct = cAccountInformation.getAccount(1, TradingAcct)
                                         ' The closing sell uses the same bid-side price rule as
                                         ' Enter Short.
@@ -626,7 +626,7 @@ Partial Public Class frmAntenna
                                 pWinText = Mid(mTS.symbol, Len(mTS.symbol) - 1, 1)
                                 selfMonth = cContractInformation.getFuturesMonthIndexFromCode(pWinText) + 1
                                 pWinText = Strings.Right(mTS.symbol, 1)
-                                selfYear = CInt(CStr(cContractInformation.getYearFromCode(pWinText)))
+                                selfYear = cContractInformation.getYearFromCode(pWinText)
                                 selfAcct = cAccountInformation.getAccount(1, TradingAcct)
                                 Select Case mTS.selB
                                     Case 1

@@ -26,25 +26,25 @@ Partial Public Class frmChangePwd
         ' Whitespace-only input counts as empty; the field is cleared so no stray spaces remain.
         If Trim(txtAcct.Text).Length <= 0 Then
             ' Style 48 shows the exclamation icon, and 64 on success shows the information icon.
-            MsgBox(LangStr(47), 48, LangStr(0))
+            MsgBox(LangStr(47), MsgBoxStyle.Exclamation, LangStr(0))
             txtAcct.Text = ""
             txtAcct.Focus()
             Exit Sub
         End If
         If Trim(txtPwd.Text).Length <= 0 Then
-            MsgBox(LangStr(48), 48, LangStr(0))
+            MsgBox(LangStr(48), MsgBoxStyle.Exclamation, LangStr(0))
             txtPwd.Text = ""
             txtPwd.Focus()
             Exit Sub
         End If
         If Trim(txtNPwd.Text).Length <= 0 Then
-            MsgBox(LangStr(49), 48, LangStr(0))
+            MsgBox(LangStr(49), MsgBoxStyle.Exclamation, LangStr(0))
             txtNPwd.Text = ""
             txtNPwd.Focus()
             Exit Sub
         End If
         If Trim(txtCPwd.Text).Length <= 0 Then
-            MsgBox(LangStr(50), 48, LangStr(0))
+            MsgBox(LangStr(50), MsgBoxStyle.Exclamation, LangStr(0))
             txtCPwd.Text = ""
             txtCPwd.Focus()
             Exit Sub
@@ -52,7 +52,7 @@ Partial Public Class frmChangePwd
         ' The match check uses the text as typed; the length checks and the service call use
         ' trimmed values.
         If Not txtNPwd.Text = txtCPwd.Text Then
-            MsgBox(LangStr(51), 48, LangStr(0))
+            MsgBox(LangStr(51), MsgBoxStyle.Exclamation, LangStr(0))
             txtNPwd.Text = ""
             txtCPwd.Text = ""
             txtNPwd.Focus()
@@ -60,14 +60,14 @@ Partial Public Class frmChangePwd
         End If
         ' Accepted length is 4 to 15 characters inclusive.
         If Trim(txtNPwd.Text).Length < 4 Then
-            MsgBox(LangStr(52), 48, LangStr(0))
+            MsgBox(LangStr(52), MsgBoxStyle.Exclamation, LangStr(0))
             txtNPwd.Text = ""
             txtCPwd.Text = ""
             txtNPwd.Focus()
             Exit Sub
         End If
         If Trim(txtNPwd.Text).Length > 15 Then
-            MsgBox(LangStr(53), 48, LangStr(0))
+            MsgBox(LangStr(53), MsgBoxStyle.Exclamation, LangStr(0))
             txtNPwd.Text = ""
             txtCPwd.Text = ""
             txtNPwd.Focus()
@@ -84,7 +84,7 @@ Partial Public Class frmChangePwd
                 txtNPwd.Text = ""
                 txtCPwd.Text = ""
                 txtNPwd.Focus()
-                MsgBox(LangStr(54), 48, LangStr(0))
+                MsgBox(LangStr(54), MsgBoxStyle.Exclamation, LangStr(0))
             Case "N"
                 'no this account
                 txtAcct.Text = ""
@@ -92,29 +92,29 @@ Partial Public Class frmChangePwd
                 txtNPwd.Text = ""
                 txtCPwd.Text = ""
                 txtAcct.Focus()
-                MsgBox(LangStr(55), 48, LangStr(0))
+                MsgBox(LangStr(55), MsgBoxStyle.Exclamation, LangStr(0))
             Case "S"
                 ' can't change it's password
-                MsgBox(LangStr(56), 48, LangStr(0))
+                MsgBox(LangStr(56), MsgBoxStyle.Exclamation, LangStr(0))
             Case "T"
                 ' this account is sleep
-                MsgBox(LangStr(57), 48, LangStr(0))
+                MsgBox(LangStr(57), MsgBoxStyle.Exclamation, LangStr(0))
             Case "W"
                 'password Error
                 txtPwd.Text = ""
                 txtPwd.Focus()
-                MsgBox(LangStr(58), 48, LangStr(0))
+                MsgBox(LangStr(58), MsgBoxStyle.Exclamation, LangStr(0))
             Case "D"
                 'DB Error
                 writeLog("Change Password Error, Err Code: " & errMsg)
-                MsgBox(LangStr(59), 48, LangStr(0))
+                MsgBox(LangStr(59), MsgBoxStyle.Exclamation, LangStr(0))
             Case "E"
                 'other Error
                 writeLog("Change Password Error, Err Code: " & errMsg)
-                MsgBox(LangStr(60), 48, LangStr(0))
+                MsgBox(LangStr(60), MsgBoxStyle.Exclamation, LangStr(0))
             Case "P"
                 ' Finish
-                MsgBox(LangStr(61), 64, LangStr(0))
+                MsgBox(LangStr(61), MsgBoxStyle.Information, LangStr(0))
                 Me.Visible = False
         End Select
 
@@ -122,7 +122,7 @@ Partial Public Class frmChangePwd
         Exit Sub
 
 errHandler:
-        MsgBox(LangStr(59), 48, LangStr(0))
+        MsgBox(LangStr(59), MsgBoxStyle.Exclamation, LangStr(0))
         writeLog("Change Password, Err No: " & Err.Number & ", Desc: " & Err.Description)
     End Sub
 

@@ -217,7 +217,7 @@ Public Class frmTradingSetting
 ErrHandler:
         ' After an error the dialog stays open so the entries can be corrected. Style 48 shows the
         ' exclamation icon.
-        MsgBox(LangStr(182), 48)
+        MsgBox(LangStr(182), MsgBoxStyle.Exclamation)
     End Sub
 
     Private Sub cboCCT_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cboCCT.SelectedIndexChanged

@@ -25,7 +25,7 @@ Public Class cWriteHistoryDoer
         Dim getdatastring As String
 
         '2004/4/23增加历史数据补足代码
-        Dim nkk As Integer
+        Dim reconnectTries As Integer
         Dim LastData As cLastData
         Dim SymbolTypeNo As String
         Dim ctrhis As Boolean
@@ -75,12 +75,12 @@ Public Class cWriteHistoryDoer
             ' chunk comes next, starting at 0.
             Do
                 enlasttime = WEBService.GetTime(SymbolTypeNo)
-                nkk = 3
+                reconnectTries = 3
                 ' Makes at most three reconnect attempts, then requests anyway even if the
                 ' heartbeat is still not "P".
-                Do While WEBService.HeartBeat <> "P" AndAlso nkk > 0
+                Do While WEBService.HeartBeat <> "P" AndAlso reconnectTries > 0
                     reconnectJALTALIX()
-                    nkk = nkk - 1
+                    reconnectTries = reconnectTries - 1
                 Loop
 
                 ' Asks for data from the last accepted tick time up to the service's current time
@@ -244,10 +244,10 @@ Public Class cWriteHistoryDoer
             ' Same chunk loop and filtering rules as the resume branch above.
             Do
                 enlasttime = WEBService.GetTime(SymbolTypeNo)
-                nkk = 3
-                Do While WEBService.HeartBeat <> "P" AndAlso nkk > 0
+                reconnectTries = 3
+                Do While WEBService.HeartBeat <> "P" AndAlso reconnectTries > 0
                     reconnectJALTALIX()
-                    nkk = nkk - 1
+                    reconnectTries = reconnectTries - 1
                 Loop
 
                 getdatastring = WEBService.GetHisData(symbol, SymbolTypeNo, LastDataColl.Item(symbol).LastDataTime, enlasttime, Seq)

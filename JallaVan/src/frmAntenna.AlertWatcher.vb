@@ -18,7 +18,7 @@ Partial Public Class frmAntenna
     ''' once per handle.
     ''' </summary>
     Public Sub CapturePopUp()
-        Dim asd As Integer
+        Dim fakeOrderPrice As Integer
         While True
             ' Any error jumps to L0 and is logged, which ends the current pass. Contracts not yet
             ' reached are checked again on the next pass.
@@ -277,22 +277,22 @@ Partial Public Class frmAntenna
                                                     writeTradeLog(Now & ": " & UCase(TradingAcct), ts.symbol & "   " & upOrderPrice & "   B   " & ts.BQ & " " & orderReference & "   PopUP ID : " & hwin)
                                                 End If
                                             Else
-                                                ' asd is declared once for the whole method. If selA
+                                                ' fakeOrderPrice is declared once for the whole method. If selA
                                                 ' is outside 1 to 5, this log line shows the price
                                                 ' left over from an earlier alert.
                                                 Select Case ts.selA
                                                     Case 1
-                                                        asd = CInt(ts.A1 + ts.BAdj)
+                                                        fakeOrderPrice = CInt(ts.A1 + ts.BAdj)
                                                     Case 2
-                                                        asd = CInt(ts.A2 + ts.BAdj)
+                                                        fakeOrderPrice = CInt(ts.A2 + ts.BAdj)
                                                     Case 3
-                                                        asd = CInt(ts.A3 + ts.BAdj)
+                                                        fakeOrderPrice = CInt(ts.A3 + ts.BAdj)
                                                     Case 4
-                                                        asd = CInt(ts.A4 + ts.BAdj)
+                                                        fakeOrderPrice = CInt(ts.A4 + ts.BAdj)
                                                     Case 5
-                                                        asd = CInt(ts.A5 + ts.BAdj)
+                                                        fakeOrderPrice = CInt(ts.A5 + ts.BAdj)
                                                 End Select
-                                                writeTradeLog(Now & ": " & UCase(TradingAcct), ts.symbol & "   " & asd & "   B   " & ts.BQ & "   " & "Fake   PopUP ID : " & hwin)
+                                                writeTradeLog(Now & ": " & UCase(TradingAcct), ts.symbol & "   " & fakeOrderPrice & "   B   " & ts.BQ & "   " & "Fake   PopUP ID : " & hwin)
                                             End If
                                         End If
                                     Else
@@ -429,17 +429,17 @@ Partial Public Class frmAntenna
                                             Else
                                                 Select Case ts.selA
                                                     Case 1
-                                                        asd = CInt(ts.A1 + ts.BAdj)
+                                                        fakeOrderPrice = CInt(ts.A1 + ts.BAdj)
                                                     Case 2
-                                                        asd = CInt(ts.A2 + ts.BAdj)
+                                                        fakeOrderPrice = CInt(ts.A2 + ts.BAdj)
                                                     Case 3
-                                                        asd = CInt(ts.A3 + ts.BAdj)
+                                                        fakeOrderPrice = CInt(ts.A3 + ts.BAdj)
                                                     Case 4
-                                                        asd = CInt(ts.A4 + ts.BAdj)
+                                                        fakeOrderPrice = CInt(ts.A4 + ts.BAdj)
                                                     Case 5
-                                                        asd = CInt(ts.A5 + ts.BAdj)
+                                                        fakeOrderPrice = CInt(ts.A5 + ts.BAdj)
                                                 End Select
-                                                writeTradeLog(Now & ": " & UCase(TradingAcct), ts.symbol & "   " & asd & "   B   " & Q & "   " & "Fake   PopUP ID : " & hwin)
+                                                writeTradeLog(Now & ": " & UCase(TradingAcct), ts.symbol & "   " & fakeOrderPrice & "   B   " & Q & "   " & "Fake   PopUP ID : " & hwin)
                                             End If
                                         End If
                                     Else
@@ -570,17 +570,17 @@ Partial Public Class frmAntenna
                                             Else
                                                 Select Case ts.selB
                                                     Case 1
-                                                        asd = CInt(ts.B1 + ts.AAdj)
+                                                        fakeOrderPrice = CInt(ts.B1 + ts.AAdj)
                                                     Case 2
-                                                        asd = CInt(ts.B2 + ts.AAdj)
+                                                        fakeOrderPrice = CInt(ts.B2 + ts.AAdj)
                                                     Case 3
-                                                        asd = CInt(ts.B3 + ts.AAdj)
+                                                        fakeOrderPrice = CInt(ts.B3 + ts.AAdj)
                                                     Case 4
-                                                        asd = CInt(ts.B4 + ts.AAdj)
+                                                        fakeOrderPrice = CInt(ts.B4 + ts.AAdj)
                                                     Case 5
-                                                        asd = CInt(ts.B5 + ts.AAdj)
+                                                        fakeOrderPrice = CInt(ts.B5 + ts.AAdj)
                                                 End Select
-                                                writeTradeLog(Now & ": " & UCase(TradingAcct), ts.symbol & "   " & asd & "   A   " & ts.AQ & "   " & "Fake   PopUP ID : " & hwin)
+                                                writeTradeLog(Now & ": " & UCase(TradingAcct), ts.symbol & "   " & fakeOrderPrice & "   A   " & ts.AQ & "   " & "Fake   PopUP ID : " & hwin)
                                             End If
                                         End If
                                     Else
@@ -711,17 +711,17 @@ Partial Public Class frmAntenna
                                             Else
                                                 Select Case ts.selB
                                                     Case 1
-                                                        asd = CInt(ts.B1 + ts.AAdj)
+                                                        fakeOrderPrice = CInt(ts.B1 + ts.AAdj)
                                                     Case 2
-                                                        asd = CInt(ts.B2 + ts.AAdj)
+                                                        fakeOrderPrice = CInt(ts.B2 + ts.AAdj)
                                                     Case 3
-                                                        asd = CInt(ts.B3 + ts.AAdj)
+                                                        fakeOrderPrice = CInt(ts.B3 + ts.AAdj)
                                                     Case 4
-                                                        asd = CInt(ts.B4 + ts.AAdj)
+                                                        fakeOrderPrice = CInt(ts.B4 + ts.AAdj)
                                                     Case 5
-                                                        asd = CInt(ts.B5 + ts.AAdj)
+                                                        fakeOrderPrice = CInt(ts.B5 + ts.AAdj)
                                                 End Select
-                                                writeTradeLog(Now & ": " & UCase(TradingAcct), ts.symbol & "   " & asd & "   A   " & Q & "   " & "Fake   PopUP ID : " & hwin)
+                                                writeTradeLog(Now & ": " & UCase(TradingAcct), ts.symbol & "   " & fakeOrderPrice & "   A   " & Q & "   " & "Fake   PopUP ID : " & hwin)
 
                                             End If
                                         End If

@@ -33,7 +33,7 @@ Partial Public Class frmAntenna
 
         'Save the meta records into metastock.
         'see if metastock need update.
-		Dim itm5 As cTradingStatus
+		Dim keyTradingStatus As cTradingStatus
         ' Static and never assigned, so it keeps the default Date value. It is used below as the
         ' "no trade time yet" marker.
         Static initDate As DateTime
@@ -99,87 +99,87 @@ Partial Public Class frmAntenna
                         ' Only the first level of each also goes to grid columns 2 and 3.
                         ' Non-numeric values leave the level unchanged, and CInt rounds half to
                         ' even, so "12.5" stores 12.
-                        itm5 = getTrade(Key)
-                        If Not itm5 Is Nothing Then
+                        keyTradingStatus = getTrade(Key)
+                        If Not keyTradingStatus Is Nothing Then
                             If IsNumeric(Value) Then
-                                itm5.B1 = CInt(Value)
+                                keyTradingStatus.B1 = CInt(Value)
                             End If
 
                         End If
                     ElseIf Fid = "P401" Then
 
-                        itm5 = getTrade(Key)
-                        If Not itm5 Is Nothing Then
+                        keyTradingStatus = getTrade(Key)
+                        If Not keyTradingStatus Is Nothing Then
                             If IsNumeric(Value) Then
-                                itm5.B2 = CInt(Value)
+                                keyTradingStatus.B2 = CInt(Value)
                             End If
 
                         End If
                     ElseIf Fid = "P402" Then
 
-                        itm5 = getTrade(Key)
-                        If Not itm5 Is Nothing Then
+                        keyTradingStatus = getTrade(Key)
+                        If Not keyTradingStatus Is Nothing Then
                             If IsNumeric(Value) Then
-                                itm5.B3 = CInt(Value)
+                                keyTradingStatus.B3 = CInt(Value)
                             End If
 
                         End If
                     ElseIf Fid = "P403" Then
 
-                        itm5 = getTrade(Key)
-                        If Not itm5 Is Nothing Then
+                        keyTradingStatus = getTrade(Key)
+                        If Not keyTradingStatus Is Nothing Then
                             If IsNumeric(Value) Then
-                                itm5.B4 = CInt(Value)
+                                keyTradingStatus.B4 = CInt(Value)
                             End If
 
                         End If
                     ElseIf Fid = "P404" Then
 
-                        itm5 = getTrade(Key)
-                        If Not itm5 Is Nothing Then
+                        keyTradingStatus = getTrade(Key)
+                        If Not keyTradingStatus Is Nothing Then
                             If IsNumeric(Value) Then
-                                itm5.B5 = CInt(Value)
+                                keyTradingStatus.B5 = CInt(Value)
                             End If
 
                         End If
                     ElseIf Fid = "P410" Then
                         fgV.SetData(rowNum, 3, Value)
 
-                        itm5 = getTrade(Key)
-                        If Not itm5 Is Nothing Then
+                        keyTradingStatus = getTrade(Key)
+                        If Not keyTradingStatus Is Nothing Then
                             If IsNumeric(Value) Then
-                                itm5.A1 = CInt(Value)
+                                keyTradingStatus.A1 = CInt(Value)
                             End If
 
                         End If
                     ElseIf Fid = "P411" Then
 
-                        itm5 = getTrade(Key)
-                        If Not itm5 Is Nothing Then
+                        keyTradingStatus = getTrade(Key)
+                        If Not keyTradingStatus Is Nothing Then
                             If IsNumeric(Value) Then
-                                itm5.A2 = CInt(Value)
+                                keyTradingStatus.A2 = CInt(Value)
                             End If
 
                         End If
                     ElseIf Fid = "P412" Then
-                        itm5 = getTrade(Key)
-                        If Not itm5 Is Nothing Then
+                        keyTradingStatus = getTrade(Key)
+                        If Not keyTradingStatus Is Nothing Then
                             If IsNumeric(Value) Then
-                                itm5.A3 = CInt(Value)
+                                keyTradingStatus.A3 = CInt(Value)
                             End If
                         End If
                     ElseIf Fid = "P413" Then
-                        itm5 = getTrade(Key)
-                        If Not itm5 Is Nothing Then
+                        keyTradingStatus = getTrade(Key)
+                        If Not keyTradingStatus Is Nothing Then
                             If IsNumeric(Value) Then
-                                itm5.A4 = CInt(Value)
+                                keyTradingStatus.A4 = CInt(Value)
                             End If
                         End If
                     ElseIf Fid = "P414" Then
-                        itm5 = getTrade(Key)
-                        If Not itm5 Is Nothing Then
+                        keyTradingStatus = getTrade(Key)
+                        If Not keyTradingStatus Is Nothing Then
                             If IsNumeric(Value) Then
-                                itm5.A5 = CInt(Value)
+                                keyTradingStatus.A5 = CInt(Value)
                             End If
                         End If
                         '--------2012-08-07
@@ -222,87 +222,87 @@ Partial Public Class frmAntenna
 
                         ' Same layout for these feeds: F005, F033, F034, F056 and F057 fill B1 to
                         ' B5, and F006, F035, F036, F063 and F064 fill A1 to A5.
-                        itm5 = getTrade(Key)
-                        If Not itm5 Is Nothing Then
+                        keyTradingStatus = getTrade(Key)
+                        If Not keyTradingStatus Is Nothing Then
                             If IsNumeric(Value) Then
-                                itm5.B1 = CInt(Value)
+                                keyTradingStatus.B1 = CInt(Value)
                             End If
 
                         End If
                     ElseIf Fid = "F033" Then
 
-                        itm5 = getTrade(Key)
-                        If Not itm5 Is Nothing Then
+                        keyTradingStatus = getTrade(Key)
+                        If Not keyTradingStatus Is Nothing Then
                             If IsNumeric(Value) Then
-                                itm5.B2 = CInt(Value)
+                                keyTradingStatus.B2 = CInt(Value)
                             End If
 
                         End If
                     ElseIf Fid = "F034" Then
 
-                        itm5 = getTrade(Key)
-                        If Not itm5 Is Nothing Then
+                        keyTradingStatus = getTrade(Key)
+                        If Not keyTradingStatus Is Nothing Then
                             If IsNumeric(Value) Then
-                                itm5.B3 = CInt(Value)
+                                keyTradingStatus.B3 = CInt(Value)
                             End If
 
                         End If
                     ElseIf Fid = "F056" Then
 
-                        itm5 = getTrade(Key)
-                        If Not itm5 Is Nothing Then
+                        keyTradingStatus = getTrade(Key)
+                        If Not keyTradingStatus Is Nothing Then
                             If IsNumeric(Value) Then
-                                itm5.B4 = CInt(Value)
+                                keyTradingStatus.B4 = CInt(Value)
                             End If
 
                         End If
                     ElseIf Fid = "F057" Then
 
-                        itm5 = getTrade(Key)
-                        If Not itm5 Is Nothing Then
+                        keyTradingStatus = getTrade(Key)
+                        If Not keyTradingStatus Is Nothing Then
                             If IsNumeric(Value) Then
-                                itm5.B5 = CInt(Value)
+                                keyTradingStatus.B5 = CInt(Value)
                             End If
 
                         End If
                     ElseIf Fid = "F006" Then
                         fgV.SetData(rowNum, 3, Value)
 
-                        itm5 = getTrade(Key)
-                        If Not itm5 Is Nothing Then
+                        keyTradingStatus = getTrade(Key)
+                        If Not keyTradingStatus Is Nothing Then
                             If IsNumeric(Value) Then
-                                itm5.A1 = CInt(Value)
+                                keyTradingStatus.A1 = CInt(Value)
                             End If
 
                         End If
                     ElseIf Fid = "F035" Then
 
-                        itm5 = getTrade(Key)
-                        If Not itm5 Is Nothing Then
+                        keyTradingStatus = getTrade(Key)
+                        If Not keyTradingStatus Is Nothing Then
                             If IsNumeric(Value) Then
-                                itm5.A2 = CInt(Value)
+                                keyTradingStatus.A2 = CInt(Value)
                             End If
 
                         End If
                     ElseIf Fid = "F036" Then
-                        itm5 = getTrade(Key)
-                        If Not itm5 Is Nothing Then
+                        keyTradingStatus = getTrade(Key)
+                        If Not keyTradingStatus Is Nothing Then
                             If IsNumeric(Value) Then
-                                itm5.A3 = CInt(Value)
+                                keyTradingStatus.A3 = CInt(Value)
                             End If
                         End If
                     ElseIf Fid = "F063" Then
-                        itm5 = getTrade(Key)
-                        If Not itm5 Is Nothing Then
+                        keyTradingStatus = getTrade(Key)
+                        If Not keyTradingStatus Is Nothing Then
                             If IsNumeric(Value) Then
-                                itm5.A4 = CInt(Value)
+                                keyTradingStatus.A4 = CInt(Value)
                             End If
                         End If
                     ElseIf Fid = "F064" Then
-                        itm5 = getTrade(Key)
-                        If Not itm5 Is Nothing Then
+                        keyTradingStatus = getTrade(Key)
+                        If Not keyTradingStatus Is Nothing Then
                             If IsNumeric(Value) Then
-                                itm5.A5 = CInt(Value)
+                                keyTradingStatus.A5 = CInt(Value)
                             End If
                         End If
                         '--------2012-08-07

@@ -87,17 +87,17 @@ Module modMisc
     ''' </summary>
     Public Sub ResetHisDataLog()
         Dim DateFilePath, DateCheck As String
-        Dim fofr As StreamReader
-        Dim fofw As StreamWriter
+        Dim dateReader As StreamReader
+        Dim dateWriter As StreamWriter
 
         Try
             DateFilePath = Application.StartupPath & "\HisDataLog_" & WeekdayName(Weekday(Date.Today)) & ".log"
             ' OpenOrCreate makes an empty file when none exists, so a missing file does not fail
             ' here. Closing the reader also closes the stream, which releases the file before it
             ' is reopened for writing.
-            fofr = New StreamReader(New FileStream(DateFilePath, FileMode.OpenOrCreate))
-            DateCheck = fofr.ReadLine()
-            fofr.Close()
+            dateReader = New StreamReader(New FileStream(DateFilePath, FileMode.OpenOrCreate))
+            DateCheck = dateReader.ReadLine()
+            dateReader.Close()
 
             ' ReadLine gives Nothing for a new or empty file, and VB's <> treats Nothing as "", so
             ' that case also rewrites the file. The test is an exact string match, so this format
@@ -105,9 +105,9 @@ Module modMisc
             If DateCheck <> DateTime.Now.ToString("dd-MM-yyyy") Then
                 ' Create truncates, so everything from the same weekday one week earlier is
                 ' dropped and the file restarts with today's date line.
-                fofw = New StreamWriter(New FileStream(DateFilePath, FileMode.Create))
-                fofw.WriteLine(DateTime.Now.ToString("dd-MM-yyyy"))
-                fofw.Close()
+                dateWriter = New StreamWriter(New FileStream(DateFilePath, FileMode.Create))
+                dateWriter.WriteLine(DateTime.Now.ToString("dd-MM-yyyy"))
+                dateWriter.Close()
             End If
         Catch err As Exception
         End Try
@@ -133,23 +133,23 @@ Module modMisc
     ''' </summary>
     Public Sub ResetRTDataLog()
         Dim DateFilePath, DateCheck As String
-        Dim fofr As StreamReader
-        Dim fofw As StreamWriter
+        Dim dateReader As StreamReader
+        Dim dateWriter As StreamWriter
 
         Try
             DateFilePath = Application.StartupPath & "\RTDataLog_" & WeekdayName(Weekday(Date.Today)) & ".csv"
-            fofr = New StreamReader(New FileStream(DateFilePath, FileMode.OpenOrCreate))
-            DateCheck = fofr.ReadLine()
-            fofr.Close()
+            dateReader = New StreamReader(New FileStream(DateFilePath, FileMode.OpenOrCreate))
+            DateCheck = dateReader.ReadLine()
+            dateReader.Close()
 
             If DateCheck <> DateTime.Now.ToString("dd-MM-yyyy") Then
-                fofw = New StreamWriter(New FileStream(DateFilePath, FileMode.Create))
-                fofw.WriteLine(DateTime.Now.ToString("dd-MM-yyyy"))
+                dateWriter = New StreamWriter(New FileStream(DateFilePath, FileMode.Create))
+                dateWriter.WriteLine(DateTime.Now.ToString("dd-MM-yyyy"))
                 ' The column row comes after the date line, so the first row of the CSV is the
                 ' date, not the header. writeRTDataLog supplies LocalTime and the comma, so
                 ' callers pass conID,Key,Fid,Value already joined with commas.
-                fofw.WriteLine("LocalTime,conID,Key,Fid,Value")
-                fofw.Close()
+                dateWriter.WriteLine("LocalTime,conID,Key,Fid,Value")
+                dateWriter.Close()
             End If
         Catch err As Exception
         End Try
@@ -176,19 +176,19 @@ Module modMisc
     ''' </summary>
     Public Sub ResetSendTradeLog()
         Dim DateFilePath, DateCheck As String
-        Dim fofr As StreamReader
-        Dim fofw As StreamWriter
+        Dim dateReader As StreamReader
+        Dim dateWriter As StreamWriter
 
         Try
             DateFilePath = Application.StartupPath & "\SendTradeLog_" & WeekdayName(Weekday(Date.Today)) & ".log"
-            fofr = New StreamReader(New FileStream(DateFilePath, FileMode.OpenOrCreate))
-            DateCheck = fofr.ReadLine()
-            fofr.Close()
+            dateReader = New StreamReader(New FileStream(DateFilePath, FileMode.OpenOrCreate))
+            DateCheck = dateReader.ReadLine()
+            dateReader.Close()
 
             If DateCheck <> DateTime.Now.ToString("dd-MM-yyyy") Then
-                fofw = New StreamWriter(New FileStream(DateFilePath, FileMode.Create))
-                fofw.WriteLine(DateTime.Now.ToString("dd-MM-yyyy"))
-                fofw.Close()
+                dateWriter = New StreamWriter(New FileStream(DateFilePath, FileMode.Create))
+                dateWriter.WriteLine(DateTime.Now.ToString("dd-MM-yyyy"))
+                dateWriter.Close()
             End If
         Catch err As Exception
         End Try

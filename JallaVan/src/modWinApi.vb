@@ -37,25 +37,25 @@ Module modWinApi
     Public Const SWP_SHOWWINDOW As Short = &H40S
 
     Public Sub LoadSound()
-        Dim bbb As IO.FileStream
-        Dim bbr As IO.BinaryReader
+        Dim soundFile As IO.FileStream
+        Dim soundReader As IO.BinaryReader
 
         Dim aByte(BLOCK_SIZE) As Byte
         ReDim wavCCT(0)
-        bbb = New IO.FileStream(Application.StartupPath & SOUND_CCT, IO.FileMode.OpenOrCreate)
-        bbr = New IO.BinaryReader(bbb)
+        soundFile = New IO.FileStream(Application.StartupPath & SOUND_CCT, IO.FileMode.OpenOrCreate)
+        soundReader = New IO.BinaryReader(soundFile)
 
         Dim startPos As Integer
-        aByte = bbr.ReadBytes(BLOCK_SIZE)
+        aByte = soundReader.ReadBytes(BLOCK_SIZE)
         While aByte.Length > 0
 
             startPos = wavCCT.Length - 1
             ReDim Preserve wavCCT(wavCCT.Length + aByte.Length - 1)
             Array.Copy(aByte, 0, wavCCT, startPos, aByte.Length)
-            aByte = bbr.ReadBytes(BLOCK_SIZE)
+            aByte = soundReader.ReadBytes(BLOCK_SIZE)
         End While
-        bbr.Close()
-        bbb.Close()
+        soundReader.Close()
+        soundFile.Close()
     End Sub
 
     Public Sub PlayCCT()

@@ -276,8 +276,8 @@ Partial Public Class frmAntenna
 
     Private Sub menuDisconFATS_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles menuDisconFATS.Click
         ' Any error jumps to ErrHan, which logs it and resumes at the next statement, so later
-        ' steps such as re-enabling menuConFATS still run. If the user never logged on, both thread fields are still
-        ' Nothing, so the first Abort call raises an error and lands here.
+        ' steps such as re-enabling menuConFATS still run. If the user never logged on, both
+        ' thread fields are still Nothing, so the first Abort call raises an error and lands here.
         On Error GoTo ErrHan
 
         ' FATSLogOn is cleared before the threads are aborted and orders are removed.

@@ -622,8 +622,9 @@ Partial Public Class frmAntenna
                                Is24HrPrice And (DateDiff(DateInterval.Second, CDate(Format(mRcd.ldate, "HH:mm:ss")), CDate(FutHDBE)) <= 0 Or DateDiff(DateInterval.Second, CDate("08:00:00"), CDate(Format(mRcd.ldate, "HH:mm:ss"))) <= 0) Then
 
                                 If mRcd.lprice <> -1 Then
-                                    lRet = SendTrade(Key, mRcd.lprice, 0, 0, 0, 0, 0, 1000, 0, 0, mRcd.ldate.AddHours(-HourAdj).Year, _
-                                                     mRcd.ldate.AddHours(-HourAdj).Month, mRcd.ldate.AddHours(-HourAdj).Day, mRcd.ldate.AddHours(-HourAdj).Hour, _
+                                    Dim newTime As DateTime = mRcd.ldate.AddHours(-HourAdj)
+                                    lRet = SendTrade(Key, mRcd.lprice, 0, 0, 0, 0, 0, 1000, 0, 0, newTime.Year, _
+                                                     newTime.Month, newTime.Day, newTime.Hour, _
                                                      mRcd.ldate.Minute, mRcd.ldate.Second, errCode)
                                     If isWriteDataLog Then writeSendTradeLog("ticker:" & Key & ",Trade:" & CStr(mRcd.lprice) & ",OpenPrice:" & CStr(0) & ",HighPrice:" & CStr(0) & ",LowPrice:" & CStr(0) & ",Change:" & CStr(0) & ",PrevClose:" & CStr(0) & ",Base:" & CStr(1000) & ",tvolume:" & CStr(mRcd.ldqty) & ",cvolume:" & CStr(0) & ",iYear:" & CStr(mRcd.ldate.Year) & ",iMonth:" & CStr(mRcd.ldate.Month) & ",iDay:" & CStr(mRcd.ldate.Day) & ",iHour:" & CStr(mRcd.ldate.Hour - HourAdj) & ",iMinutes:" & CStr(mRcd.ldate.Minute) & ",iSecond:" & CStr(mRcd.ldate.Second) & ",errCode:" & CStr(errCode))
                                     mRcd.ReadyForMetastock = False

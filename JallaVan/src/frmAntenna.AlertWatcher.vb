@@ -780,6 +780,8 @@ L0:
             If TypeOf Err.GetException() Is ThreadAbortException Then Exit Sub
             ' Only Err.Description is logged, so the failing contract and alert are not recorded.
             Call modMisc.writeLog(Now & " fAntenna.tmrTrade_Elapsed error: " & Err.Description)
+            ' Resume ends the handling of this error, so that L0 also catches one on a later pass.
+            Resume L1
 L1:
             ' The sleep runs after every pass, including errors and skipped passes, so it sets the
             ' polling interval.

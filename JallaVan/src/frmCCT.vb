@@ -80,6 +80,8 @@ Public Class frmCCT
         End If
 
         Dim Price As Integer
+        ' The quantity this tick has added to frmCCT_OutBid or frmCCT_OutAsk and not yet taken off.
+        Dim reserved As Integer
 
         ' cd reaches 0 only after Countdown ticks. With Countdown 3 the label shows 3, 2, 1, 0 and
         ' the order goes out on the fourth one-second tick. If hwin is already in the popup ID
@@ -129,6 +131,7 @@ Public Class frmCCT
                             ' outAsk 0 give 6, 3 and 5 against the three maxima.
                             If .frmCCT_OutBid + .doneBid + .outBid + .BQ <= .maxDoneBid And .frmCCT_OutBid + .outBid + .BQ <= .maxOutBid And .frmCCT_OutBid + .doneBid + .BQ + .outBid - .doneAsk - .outAsk <= .PLimit Then
                                 .frmCCT_OutBid = .frmCCT_OutBid + .BQ
+                                reserved = .BQ
                                 Dim iResult As Long = webConn.InputOrder(UCase(modAntenna.TradingAcct), _
                                                                  .symbol, maturity_mm, maturity_yymm, _
                                             "HKFE_F", 1, Price, Qty, account.AECode, 1, modAntenna.FATSloginID & "~Meta", 1, _
@@ -144,6 +147,7 @@ Public Class frmCCT
 
 
                                 .frmCCT_OutBid = .frmCCT_OutBid - .BQ
+                                reserved = 0
                                 writeTradeLog(Now & ": " & UCase(TradingAcct), .symbol & "   " & Price & "   B   " & Qty & " " & iResult & "   PopUP ID : " & hwin)
 
 
@@ -173,6 +177,7 @@ Public Class frmCCT
                             ' position (ask side minus doneBid and outBid) against PLimit.
                             If .frmCCT_OutAsk + .doneAsk + .outAsk + .AQ <= .maxDoneAsk And .frmCCT_OutAsk + .outAsk + .AQ <= .maxOutAsk And .frmCCT_OutAsk + .doneAsk + .AQ + .outAsk - .doneBid - .outBid <= .PLimit Then
                                 .frmCCT_OutAsk = .frmCCT_OutAsk + .AQ
+                                reserved = .AQ
                                 Dim iResult As Long = webConn.InputOrder(UCase(modAntenna.TradingAcct), _
                                                                  .symbol, maturity_mm, maturity_yymm, _
                                             "HKFE_F", 0, Price, Qty, account.AECode, 1, modAntenna.FATSloginID & "~Meta", 0, _
@@ -185,6 +190,7 @@ Public Class frmCCT
                                 End If
 
                                 .frmCCT_OutAsk = .frmCCT_OutAsk - .AQ
+                                reserved = 0
                                 writeTradeLog(Now & ": " & UCase(TradingAcct), .symbol & "   " & Price & "   A   " & Qty & " " & iResult & "   PopUP ID : " & hwin)
                             Else
                                 writeLog(Now & ":  frmCCT skip this Count down popup because of over the limit (Ask) !")
@@ -280,6 +286,8 @@ Public Class frmCCT
         Exit Sub
 errHandler:
         writeLog(Now & " fCCT.tmr_Elapsed error: " & Err.Description)
+        ' An order call that raised skipped the line that takes its reservation off again.
+        If OrderBuy = 1 Then TradeStatus.frmCCT_OutBid -= reserved Else TradeStatus.frmCCT_OutAsk -= reserved
     End Sub
 
     Private Sub cmdCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdCancel.Click

@@ -15,14 +15,23 @@ Public Class AutoTradeTests
 
     ''' <summary>Connect FATS (O turns green) and turn trading on for a symbol; an Enter Long alert
     ''' raised on the charting stand-in by a process named like the charting program is closed.
-    ''' Past the symbol's outstanding limit (out bid + BQ above maxOutBid) it places nothing;
-    ''' within it, when the countdown ticket's countdown ends, it becomes a buy at A1 + BAdj on the
-    ''' trading stand-in; the order comes back on the order feed as outstanding, Recover Orders
-    ''' rebuilds it from the trading service, and Disconnect FATS withdraws it and ends the alert
-    ''' watcher.</summary>
+    ''' An alert whose process has ended fails each pass, and the watcher goes on. Past the
+    ''' symbol's outstanding limit (out bid + BQ above maxOutBid) it places nothing. A countdown
+    ''' ticket whose order call fails takes back what it reserved. Within the limits, when the
+    ''' ticket's countdown ends, it becomes a buy at A1 + BAdj on the trading stand-in; the order
+    ''' comes back on the order feed as outstanding, Recover Orders rebuilds it from the trading
+    ''' service, and Disconnect FATS withdraws it and ends the alert watcher.</summary>
     <Fact>
     Public Sub AlertBecomesAnOrderAndDisconnectFatsWithdrawsIt()
         ConnectWithTradingOn("HSIZ6")
+        Dim ended As Process = Process.Start("/bin/true")
+        ended.WaitForExit()
+        Dim alert As String = Path.Combine(Environment.CurrentDirectory, "charting", "windows", "HSIZ6 Enter Long Alert")
+        File.WriteAllText(alert, CStr(ended.Id))
+        Threading.Thread.Sleep(1500)
+        File.Delete(alert)
+        Assert.True(fAntenna.Thread_GetPopUp.IsAlive)
+
         Dim ts As cTradingStatus = getTrade("HSIZ6"), limit As Integer = ts.maxOutBid
         ts.maxOutBid = 0
         Dim placed As Integer = program.Data.Orders.Count, ticket As frmCCT = fCCT
@@ -32,6 +41,21 @@ Public Class AutoTradeTests
         Assert.Same(ticket, fCCT)
         Assert.Equal(placed, program.Data.Orders.Count)
         ts.maxOutBid = limit
+
+        ' The trading stand-in fails the order call while its trader has no accounts listed.
+        Dim trader As String() = program.Data.Records("trader").First(Function(t) t(0) = "FATS01"), accounts As String = trader(2)
+        trader(2) = Nothing
+        Try
+            shower = RaiseAlert("HSIZ6")
+            ProgramFixture.WaitFor(Function() fCCT IsNot Nothing AndAlso fCCT IsNot ticket AndAlso isPopUpExist_CCT(fCCT.hwin))
+            ' Read on the UI thread once the ticket's tick that made the call has ended.
+            Assert.Equal(0, ProgramFixture.OnUi(Function() ts.frmCCT_OutBid))
+        Finally
+            trader(2) = accounts
+            shower.Kill()
+        End Try
+        ProgramFixture.Click(fCCT.cmdCancel)
+        ProgramFixture.WaitFor(Function() Not fCCT.Modal AndAlso fAntenna.Enabled)
 
         Dim order As String() = OrderFromAlert("HSIZ6", False)
         Assert.Equal({"ACC001", "HSIZ6", "1", "25020", "1", "OS"}, {order(0), order(3), order(5), order(6), order(7), order(10)})

@@ -146,6 +146,8 @@ Public Class frmTradingSetting
         ' The offsets are zeroed on ts at once, with no Confirm needed.
         ts.doneAskOffset = 0
         ts.doneBidOffset = 0
+        txtEmgBid.Text = ts.doneBidOffset
+        txtEmgAsk.Text = ts.doneAskOffset
     End Sub
 
     Private Sub cmdConfirm_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdConfirm.Click
@@ -154,9 +156,26 @@ Public Class frmTradingSetting
         ' ''''''''''''''''''''''''''''''''''''''''''''
         On Error GoTo ErrHandler
 
-        ' ts is written field by field before any check. If a CInt fails on empty or non-numeric
-        ' text, or the range check fails, the fields already assigned stay changed in ts while the
-        ' form stays open.
+        ' Every entry is checked before ts is written, so a refused entry leaves ts as it was. A
+        ' CInt fails on empty or non-numeric text, and a value out of range raises below.
+        Dim bError As Boolean
+        bError = False
+        ' Adjustments are not range-checked and may have either sign. A countdown of 0 is allowed,
+        ' while every quantity, amount and the position limit must be above 0.
+        If Not IsNumeric(txtBAdj.Text) Or Not IsNumeric(txtAAdj.Text) Or _
+            CInt(txtBQ.Text) <= 0 Or CInt(txtAQ.Text) <= 0 Or _
+            CInt(txtBAmount.Text) <= 0 Or CInt(txtAAmount.Text) <= 0 Or _
+            CInt(txtOBAmount.Text) <= 0 Or CInt(txtOAAmount.Text) <= 0 Or _
+            CInt(txtPLimit.Text) <= 0 Or CInt(txtCCTTime.Text) < 0 Then
+            bError = True
+        End If
+
+        If bError Then
+            ' Raising an error sends range failures to the same handler and message as failed
+            ' conversions.
+            Err.Raise(20000)
+        End If
+
         ts.selA = cboBuyAt.SelectedIndex + 1
         ts.BAdj = CInt(txtBAdj.Text)
         ts.BQ = CInt(txtBQ.Text)
@@ -183,23 +202,6 @@ Public Class frmTradingSetting
             ts.PlaySound = True
         Else
             ts.PlaySound = False
-        End If
-
-        Dim bError As Boolean
-        bError = False
-        ' Adjustments are not range-checked and may have either sign. A countdown of 0 is allowed,
-        ' while every quantity, amount and the position limit must be above 0.
-        If ts.BQ <= 0 Or ts.AQ <= 0 Or _
-            ts.maxDoneBid <= 0 Or ts.maxDoneAsk <= 0 Or _
-            ts.maxOutBid <= 0 Or ts.maxOutAsk <= 0 Or _
-            ts.PLimit <= 0 Or ts.Countdown < 0 Then
-            bError = True
-        End If
-
-        If bError Then
-            ' Raising an error sends range failures to the same handler and message as failed
-            ' conversions.
-            Err.Raise(20000)
         End If
 
         ' If the symbol is not in the trade collection, the new values stay only in ts, but the

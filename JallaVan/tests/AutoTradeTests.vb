@@ -92,8 +92,9 @@ Public Class AutoTradeTests
     End Sub
 
     ''' <summary>Double-clicking a symbol's row opens its trading settings: an empty position limit
-    ''' is refused with the message and the form stays, Reset reloads the kept limit, and Confirm
-    ''' keeps a new countdown for the symbol and for LastTrade.txt.</summary>
+    ''' is refused with the message, the form stays and the symbol keeps its quantity; Reset reloads
+    ''' the kept limit and shows the offsets it zeroes, and Confirm keeps a new countdown for the
+    ''' symbol and for LastTrade.txt.</summary>
     <Fact>
     Public Sub TradingSettingsRefuseInvalidInputAndConfirmKeepsThem()
         ProgramFixture.Connect("DEMO", "demo1234")
@@ -101,19 +102,23 @@ Public Class AutoTradeTests
         ConnectFats()
         ClickGrid(1, 0, "OnDoubleClick")
         ProgramFixture.WaitFor(Function() ProgramFixture.OnUi(Function() fTradingSetting IsNot Nothing AndAlso fTradingSetting.Visible))
-        Dim limit As String = ProgramFixture.OnUi(Function() fTradingSetting.txtPLimit.Text)
+        Dim limit As String = ProgramFixture.OnUi(Function() fTradingSetting.txtPLimit.Text), quantity As Integer = getTrade("HSIF7").BQ
         ProgramFixture.OnUi(Function()
                                 fTradingSetting.txtPLimit.Text = ""
+                                fTradingSetting.txtBQ.Text = "0"
+                                fTradingSetting.cbxAdjust.Checked = True
+                                fTradingSetting.btnUpBid.PerformClick()
                                 Return True
                             End Function)
         ProgramFixture.Click(fTradingSetting.cmdConfirm)
         Assert.Equal(LangStr(182), ProgramFixture.Answer("OK"))
         Assert.True(ProgramFixture.OnUi(Function() fTradingSetting.Visible))
+        Assert.Equal(quantity, getTrade("HSIF7").BQ)
         ProgramFixture.OnUi(Function()
                                 fTradingSetting.cmdReset.PerformClick()
                                 Return True
                             End Function)
-        Assert.Equal(limit, ProgramFixture.OnUi(Function() fTradingSetting.txtPLimit.Text))
+        Assert.Equal({limit, "0"}, ProgramFixture.OnUi(Function() {fTradingSetting.txtPLimit.Text, fTradingSetting.txtEmgBid.Text}))
 
         ProgramFixture.OnUi(Function()
                                 fTradingSetting.txtCCTTime.Text = "7"

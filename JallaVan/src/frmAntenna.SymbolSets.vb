@@ -73,8 +73,8 @@ Partial Public Class frmAntenna
             Do While Not EOF(ff)
                 Syml = LineInput(ff)
                 ' Each saved line is wrapped in quotes by WriteLine, so this strips the first and
-                ' last character. A line shorter than two characters throws, and the Catch below
-                ' ends the whole load at that point.
+                ' last character. A line shorter than two characters holds no symbol and is skipped.
+                If Syml.Length < 2 Then Continue Do
                 Syml = Syml.Substring(1, Syml.Length - 2)
                 Syml = ForeignFuturesDefaultContract.RawToCyrirelForm(Syml)
                 Dim iRcd As New cMetaRecord
@@ -131,8 +131,9 @@ Partial Public Class frmAntenna
                     .MetaOn = True
                     .ReadyForMetastock = False
                 End With
-                ' The key is the symbol. mRcdColl was emptied above, so a symbol listed twice in
-                ' the file throws here and stops the rest of the load.
+                ' The key is the symbol. mRcdColl was emptied above, so only a symbol listed twice in
+                ' the file is found here; like Add Symbol, the load passes over it without a message.
+                If mRcdColl.Contains(Syml) Then Continue Do
                 mRcdColl.Add(iRcd, Syml)
                 ' mRcdCollAll is never cleared here and keeps records across loads, so it only
                 ' gets symbols it lacks.

@@ -39,14 +39,17 @@ Public Class SymbolTests
     End Sub
 
     ''' <summary>Save set writes the grid's symbols to SymSet.txt; after Remove all, Load set
-    ''' rebuilds the grid from it.</summary>
+    ''' rebuilds the grid from it, passing over an empty line and a symbol listed twice, and the
+    ''' symbol's prices come in.</summary>
     <Fact>
     Public Sub SavedSetLoadsBack()
         ProgramFixture.Connect("DEMO", "demo1234")
         ProgramFixture.AddSymbol("MHIZ6")
         ProgramFixture.Click(fAntenna.menuSSym1)
         ProgramFixture.Answer("OK")
-        Assert.Equal({"""MHIZ6"""}, File.ReadAllLines(Path.Combine(Application.StartupPath, "SymSet.txt")))
+        Dim saved As String = Path.Combine(Application.StartupPath, "SymSet.txt")
+        Assert.Equal({"""MHIZ6"""}, File.ReadAllLines(saved))
+        File.AppendAllLines(saved, {"", """MHIZ6"""})
 
         ProgramFixture.OnUi(Function()
                                 fAntenna.menuRmvAll.PerformClick()
@@ -56,7 +59,9 @@ Public Class SymbolTests
 
         ProgramFixture.Click(fAntenna.menuLSym1)
         ProgramFixture.CloseHisFin()
-        Assert.Equal("MHIZ6", ProgramFixture.OnUi(Function() fAntenna.fgV.GetData(1, 0)))
+        Assert.Equal({"MHIZ6", 2}, ProgramFixture.OnUi(Function() New Object() {fAntenna.fgV.GetData(1, 0), fAntenna.fgV.Rows.Count}))
+        program.Feed.Publish("\RealTime\HKFE\MHIZ6", ProgramFixture.Fields("P11", "25040"))
+        ProgramFixture.WaitFor(Function() ProgramFixture.OnUi(Function() CStr(fAntenna.fgV.GetData(1, 1))) = "25040")
         ProgramFixture.Disconnect()
     End Sub
 

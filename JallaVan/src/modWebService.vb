@@ -50,6 +50,7 @@ Module modWebService
             wc.Dispose()
             wc = Nothing
         Catch ex As System.Net.WebException
+            retString = ServerUrl("https://fats.broker.example/ATrader/RM.asmx") & "~:~" & ServerUrl("https://fats.broker.example/FFATrader/FFRM.asmx")
             writeLog(Date.Now & " modWebService.ConnectToGuidePage error 1: " & ex.ToString())
         Catch ex As Exception
             retString = ServerUrl("https://fats.broker.example/ATrader/RM.asmx") & "~:~" & ServerUrl("https://fats.broker.example/FFATrader/FFRM.asmx")

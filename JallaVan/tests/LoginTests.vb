@@ -44,11 +44,21 @@ Public Class LoginTests
     End Sub
 
     ''' <summary>Server > Connect with a wrong password and with an unknown login shows the
-    ''' refusal's message and leaves the form usable; the right password then connects.</summary>
+    ''' refusal's message and leaves the form usable; the right password then connects. The
+    ''' virtual platform ticked and unticked while the guide page is out of reach sets the services
+    ''' up on the fallback addresses, with their cookies, so the session holds.</summary>
     <Fact>
     Public Sub RefusedLoginShowsItsMessageAndTheFormStaysUsable()
         ProgramFixture.Click(fAntenna.menuCon)
         ProgramFixture.WaitFor(Function() ProgramFixture.OnUi(Function() fJALTALIXLogin.Visible))
+        Dim guide As String = guidanceAddressArray(0)
+        guidanceAddressArray(0) = "http://127.0.0.1:9/ats/fatsip.asp"
+        ProgramFixture.OnUi(Function()
+                                fJALTALIXLogin.CB_VirtualPlatform.Checked = True
+                                fJALTALIXLogin.CB_VirtualPlatform.Checked = False
+                                Return True
+                            End Function)
+        guidanceAddressArray(0) = guide
         For Each refusal As String() In {New String() {"DEMO", "wrong", LangStr(58)}, New String() {"NOBODY", "demo1234", LangStr(55)}}
             Login(refusal(0), refusal(1))
             Assert.Equal(refusal(2), ProgramFixture.Answer("OK"))
@@ -57,6 +67,7 @@ Public Class LoginTests
         Next
         Login("DEMO", "demo1234")
         ProgramFixture.WaitFor(Function() HBOn)
+        Assert.Equal("P", WEBService.HeartBeat())
         ProgramFixture.Disconnect()
     End Sub
 

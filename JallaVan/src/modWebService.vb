@@ -5,8 +5,8 @@ Module modWebService
     Public CookiesJALTALIX As System.Net.CookieContainer
     Public CookiesRM As System.Net.CookieContainer
     Public CookiesFFRM As System.Net.CookieContainer
-    Public guidanceAddressArray() As String = {ServerUrl("http://guide.broker.example/ats/fatsip.asp"), _
-                                                ServerUrl("http://203.0.113.10/ats/fatsip.asp")}
+    Public guidanceAddressArray() As String = {ServerUrl("https://guide.broker.example/ats/fatsip.asp"), _
+                                                ServerUrl("https://203.0.113.10/ats/fatsip.asp")}
     Public guidanceAddressDelayPenaltyArray() As Integer = {0, 3000}
 
     ''' <summary>

@@ -22,7 +22,7 @@ Namespace FFutWebServ
             MyBase.New
             ' Every new instance targets this fixed endpoint, and all calls in this class go
             ' there. Assign Url after construction to reach another server.
-            Me.Url = ServerUrl("http://192.168.18.67/FFATrader/FFRM.asmx")
+            Me.Url = ServerUrl("https://192.168.18.67/FFATrader/FFRM.asmx")
         End Sub
         
         '''<remarks/>

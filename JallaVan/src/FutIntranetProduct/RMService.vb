@@ -15,7 +15,7 @@ Namespace FutIntranetProduct
 
         Public Sub New()
             MyBase.New
-            Me.Url = ServerUrl("http://203.0.113.92/ATrader/RM.asmx")
+            Me.Url = ServerUrl("https://203.0.113.92/ATrader/RM.asmx")
         End Sub
 
         <System.Web.Services.Protocols.SoapDocumentMethodAttribute("http://trading.example/ATrader/GetClientWatchLists", RequestNamespace:="http://trading.example/ATrader/", ResponseNamespace:="http://trading.example/ATrader/", Use:=System.Web.Services.Description.SoapBindingUse.Literal, ParameterStyle:=System.Web.Services.Protocols.SoapParameterStyle.Wrapped)>  _

@@ -25,7 +25,7 @@ Namespace hk.com.galdetec.jaltalix
             MyBase.New
             ' The service path ends in .asmx. The SOAPAction values in the method attributes
             ' repeat the same host and namespace, so they are not derived from this Url.
-            Me.Url = ServerUrl("http://quotes.example/MSRTNET/JALTALIXService.asmx")
+            Me.Url = ServerUrl("https://quotes.example/MSRTNET/JALTALIXService.asmx")
         End Sub
         
         ''' <summary>

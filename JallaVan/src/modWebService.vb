@@ -22,7 +22,8 @@ Module modWebService
 
     Public Function ConnectToGuidePage() As String
         Dim i As Integer = 0
-        Dim retString As String
+        ' The service addresses used when the guide page can't be read.
+        Dim retString As String = ServerUrl("https://fats.broker.example/ATrader/RM.asmx") & "~:~" & ServerUrl("https://fats.broker.example/FFATrader/FFRM.asmx")
         Dim servRM As String
         Dim servFFRM As String
 
@@ -50,10 +51,8 @@ Module modWebService
             wc.Dispose()
             wc = Nothing
         Catch ex As System.Net.WebException
-            retString = ServerUrl("https://fats.broker.example/ATrader/RM.asmx") & "~:~" & ServerUrl("https://fats.broker.example/FFATrader/FFRM.asmx")
             writeLog(Date.Now & " modWebService.ConnectToGuidePage error 1: " & ex.ToString())
         Catch ex As Exception
-            retString = ServerUrl("https://fats.broker.example/ATrader/RM.asmx") & "~:~" & ServerUrl("https://fats.broker.example/FFATrader/FFRM.asmx")
             writeLog(Date.Now & " modWebService.ConnectToGuidePage error 2: " & ex.ToString())
         End Try
         Return retString
